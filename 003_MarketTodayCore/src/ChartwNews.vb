@@ -244,16 +244,16 @@ ErrorHandler:
         panel = StockChartX1.AddChartPanel()
 
         ' Add open, high, low and close series to the price panel
-        StockChartX1.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.scSeriesOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.scSeriesOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.scSeriesOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.scSeriesOHLC, panel)
+        StockChartX1.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
         StockChartX1.SeriesColor(Symbol & ".close") = ColorTranslator.ToOle(Color.Lime)
 
         ' Add a chart panel to display volume
         panel = StockChartX1.AddChartPanel()
         ' Add the volume series and set the format
-        StockChartX1.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.scSeriesVolume, panel)
+        StockChartX1.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.stVolumeChart, panel)
         StockChartX1.SeriesColor(Symbol & ".volume") = ColorTranslator.ToOle(Color.OrangeRed)
         StockChartX1.SeriesWeight(Symbol & ".volume") = 3
 

@@ -127,10 +127,10 @@ ErrHandler:
         ' Symbols are placed at fixed record indices on the "msft" series, using that bar's low or
         ' high as the Y value. The stop text is the low minus 1, so a low of 25.40 shows a stop of
         ' 24.40.
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 50), 50, STOCKCHARTXLib.SymbolType.ARROW_UP_GREEN, "Buy 1", "Buy MSFT here" & vbCrLf & "and place stop at $" & CDec(StockChartX1.GetValue("msft.low", 50) - 1))
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.high", 55), 55, STOCKCHARTXLib.SymbolType.ARROW_DOWN_RED, "Sell 1", "Sell MSFT NOW BEFORE YOU GO BROKE!!!")
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 65), 65, STOCKCHARTXLib.SymbolType.SMALL_DASH_BLACK, "Exit 1", "EXIT!")
-        StockChartX1.AddUserSymbolObject(STOCKCHARTXLib.SymbolType.SMALL_DASH_BLACK, "Test", "This is a user" & vbCrLf & "defined symbol")
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 50), 50, STOCKCHARTXLib.SymbolType.soBuySymbolObject, "Buy 1", "Buy MSFT here" & vbCrLf & "and place stop at $" & CDec(StockChartX1.GetValue("msft.low", 50) - 1))
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.high", 55), 55, STOCKCHARTXLib.SymbolType.soSellSymbolObject, "Sell 1", "Sell MSFT NOW BEFORE YOU GO BROKE!!!")
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 65), 65, STOCKCHARTXLib.SymbolType.soExitSymbolObject, "Exit 1", "EXIT!")
+        StockChartX1.AddUserSymbolObject(STOCKCHARTXLib.SymbolType.soExitSymbolObject, "Test", "This is a user" & vbCrLf & "defined symbol")
     End Sub
 
     Public Sub mnuAddFileBmp_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddFileBmp.Popup
@@ -197,10 +197,10 @@ ErrHandler:
         m_objectType = eventArgs.objectType
         ' Line and series items get the series-delete menu, and drawn objects get the
         ' object-delete menu. Any other item type shows no menu but is still logged.
-        If eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.TREND_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.HORIZ_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.VERT_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.STUDY_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.SERIES_ITEM Then
+        If eventArgs.objectType = STOCKCHARTXLib.ObjectType.TREND_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.HORIZ_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.VERT_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.STUDY_LINE_ITEM Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.SERIES_ITEM Then
             ctmDeleteSeries.Show(Me, tmp)
             StockChartX1.Update()
-        ElseIf eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.LINE_STUDY_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.SYMBOL_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.TREND_LINE_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ItemAreaType.TEXT_OBJECT Then
+        ElseIf eventArgs.objectType = STOCKCHARTXLib.ObjectType.LINE_STUDY_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.SYMBOL_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.TREND_LINE_OBJECT Or eventArgs.objectType = STOCKCHARTXLib.ObjectType.TEXT_OBJECT Then
             ctmDeleteObject.Show(Me, tmp)
         End If
         LogEvent("ItemRightClick: " & eventArgs.name & ", X=, " & eventArgs.x & "Y=" & eventArgs.y)
@@ -277,60 +277,60 @@ ErrHandler:
     End Sub
 
     Private Sub mnuEllipse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEllipse.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.ELLIPSE_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsEllipse, CStr(Date.Now))
     End Sub
 
     Private Sub mnuRectangle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRectangle.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.RECTANGLE_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsRectangle, CStr(Date.Now))
     End Sub
 
     Private Sub mnuSolidRectangle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSolidRectangle.Click
         Dim msg As String
         msg = "Test z-Order Back"
         ' Unlike the other studies, this one always uses the same fixed name.
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.RECTANGLE_STUDY, msg)
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsRectangle, msg)
     End Sub
 
     Private Sub mnuSpeedLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSpeedLines.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.SPEED_LINES_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsSpeedLines, CStr(Date.Now))
     End Sub
 
     Private Sub mnuGannFan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGannFan.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.GANN_FAN_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsGannFan, CStr(Date.Now))
     End Sub
 
     Private Sub mnuFibonacciArcs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFibonacciArcs.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.FIBONACCI_ARCS_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsFibonacciArcs, CStr(Date.Now))
     End Sub
 
 
     Private Sub mnuFibonacciFan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFibonacciFan.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.FIBONACCI_FAN_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsFibonacciFan, CStr(Date.Now))
     End Sub
 
     Private Sub mnuFibonacciRetracements_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFibonacciRetracements.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.FIBONACCI_RETRACEMENTS_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsFibonacciRetracements, CStr(Date.Now))
     End Sub
 
     Private Sub mnuFibonacciTimeZones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFibonacciTimeZones.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.FIBONACCI_TIME_ZONES_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsFibonacciTimeZones, CStr(Date.Now))
     End Sub
 
     Private Sub mnuTironeLevels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTironeLevels.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.TIRONE_LEVELS_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsTironeLevels, CStr(Date.Now))
     End Sub
 
 
     Private Sub mnuQuadrantLines_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuadrantLines.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.QUADRANT_LINES_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsQuadrantLines, CStr(Date.Now))
     End Sub
 
     Private Sub mnuRaffRegression_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRaffRegression.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.RAFF_REGRESSION_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsRaffRegression, CStr(Date.Now))
     End Sub
 
     Private Sub mnuErrorChannels_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuErrorChannels.Click
-        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.ERROR_CHANNELS_STUDY, CStr(Date.Now))
+        StockChartX1.DrawLineStudy(STOCKCHARTXLib.StudyType.lsErrorChannel, CStr(Date.Now))
     End Sub
 
     Private Function GetArcdataConnection() As OleDbConnection

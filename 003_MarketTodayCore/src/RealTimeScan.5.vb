@@ -48,10 +48,10 @@ L0:
         Dim panel As Long = StockChartX1.AddChartPanel()
         ' These series names must match the AppendValue and SeriesColor calls below exactly,
         ' including the Symbol prefix.
-        StockChartX1.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.schartOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.schartOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.schartOHLC, panel)
-        StockChartX1.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.schartOHLC, panel)
+        StockChartX1.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
+        StockChartX1.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.stCandleChart, panel)
 
 
 
@@ -60,7 +60,7 @@ L0:
         panel = StockChartX1.AddChartPanel()
 
         'Add Volume
-        StockChartX1.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.schartVolume, panel)
+        StockChartX1.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.stVolumeChart, panel)
 
         StockChartX1.SeriesColor(Symbol & ".volume") = ColorTranslator.ToOle(System.Drawing.Color.Blue)
         StockChartX1.SeriesWeight(Symbol & ".volume") = 3
@@ -86,7 +86,7 @@ L0:
         StockChartX1.UpColor = Color.Lime
         StockChartX1.DownColor = Color.Red
         StockChartX1.DisplayTitles = True
-        StockChartX1.ScaleAlignment = STOCKCHARTXLib.ScaleAlignmentConstants.schartScaleRight
+        StockChartX1.ScaleAlignment = STOCKCHARTXLib.ScaleAlignmentType.scAlignRight
         StockChartX1.RightDrawingSpacePixels = 0
 
         StockChartX1.Update()

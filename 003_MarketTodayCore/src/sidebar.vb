@@ -528,14 +528,14 @@ Err:
         pID = StockChartX2.AddChartPanel()
         ' All five series names share the Symbol prefix. The suffixes must match the names used in
         ' AppendValue below, or the values go to a series that does not exist.
-        StockChartX2.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.scCandle, pID)
-        StockChartX2.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.scCandle, pID)
-        StockChartX2.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.scCandle, pID)
-        StockChartX2.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.scCandle, pID)
+        StockChartX2.AddSeries(Symbol & ".open", STOCKCHARTXLib.SeriesType.stCandleChart, pID)
+        StockChartX2.AddSeries(Symbol & ".high", STOCKCHARTXLib.SeriesType.stCandleChart, pID)
+        StockChartX2.AddSeries(Symbol & ".low", STOCKCHARTXLib.SeriesType.stCandleChart, pID)
+        StockChartX2.AddSeries(Symbol & ".close", STOCKCHARTXLib.SeriesType.stCandleChart, pID)
         StockChartX2.SeriesColor(Symbol & ".close") = System.Drawing.ColorTranslator.ToOle(Color.Lime)
 
         pID = StockChartX2.AddChartPanel()
-        StockChartX2.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.scBar, pID)
+        StockChartX2.AddSeries(Symbol & ".volume", STOCKCHARTXLib.SeriesType.stVolumeChart, pID)
         StockChartX2.SeriesColor(Symbol & ".volume") = System.Drawing.ColorTranslator.ToOle(Color.Blue)
         StockChartX2.SeriesWeight(Symbol & ".volume") = 3
 
