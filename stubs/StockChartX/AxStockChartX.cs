@@ -98,7 +98,7 @@ namespace AxSTOCKCHARTXLib
 			SeriesWeight = new ChartProperty<string, int>(n => Find(n) == null ? 0 : Find(n).Weight, set_SeriesWeight);
 			PanelY1 = new ChartProperty<int, int>(p => p < panels.Count ? panels[p].Top : 0,
 				(p, v) => { if (p >= 0 && p < panels.Count) panels[p].Y1 = v; Invalidate(); });
-			IndPropInt = new ChartProperty<string, int, int>((n, i) => Convert.ToInt32(Param(n, i) ?? 0), SetParam);
+			IndPropInt = new ChartProperty<string, int, int>(IntParam, SetParam);
 			IndPropStr = new ChartProperty<string, int, string>((n, i) => Convert.ToString(Param(n, i)), SetParam);
 			ObjectFillStyle = new ChartProperty<string, ObjectType, FillStyle>((n, t) => (FillStyle)FindObject(n, t).Fill,
 				(n, t, v) => FindObject(n, t).Fill = (int)v);
@@ -159,6 +159,12 @@ namespace AxSTOCKCHARTXLib
 			object v = null;
 			if (Find(name) != null) Find(name).Params.TryGetValue(index, out v);
 			return v;
+		}
+
+		private int IntParam(string name, int index)
+		{
+			object v = Param(name, index);
+			return v == null || v is string ? 0 : Convert.ToInt32(v);
 		}
 
 		private void SetParam<T>(string name, int index, T value)
@@ -446,7 +452,7 @@ namespace AxSTOCKCHARTXLib
 				string symbol = Find(source) != null && source.Contains(".") ? source.Substring(0, source.LastIndexOf('.')) : source;
 				double[] c = Values(Find(source) != null ? source : symbol + ".close");
 				double[] h = Values(symbol + ".high"), l = Values(symbol + ".low");
-				int n = Convert.ToInt32(Param(s.Name, 2) ?? 0), n3 = Convert.ToInt32(Param(s.Name, 3) ?? 0);
+				int n = IntParam(s.Name, 2), n3 = IntParam(s.Name, 3);
 				double[] r, r2 = null;
 				switch ((Indicator)s.Indicator)
 				{
@@ -454,12 +460,12 @@ namespace AxSTOCKCHARTXLib
 					case Indicator.indMACD:
 					case Indicator.indMACDHistogram:
 						r = Map(Ema(c, n3), Ema(c, n), (a, b) => a - b);
-						r2 = Ema(r, Convert.ToInt32(Param(s.Name, 4) ?? 0));
+						r2 = Ema(r, IntParam(s.Name, 4));
 						if (s.Indicator == (int)Indicator.indMACDHistogram) r = Map(r, r2, (a, b) => a - b);
 						break;
 					case Indicator.indStochasticOscillator:
 						r2 = Sma(FastK(c, h, l, n), n3);
-						r = Sma(r2, Convert.ToInt32(Param(s.Name, 4) ?? 0));
+						r = Sma(r2, IntParam(s.Name, 4));
 						break;
 					case Indicator.indWilliamsPctR: r = Map(FastK(c, h, l, n), c, (k, x) => k - 100); break;
 					case Indicator.indRelativeStrengthIndex: r = Rsi(c, n); break;
