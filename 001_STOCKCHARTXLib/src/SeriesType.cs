@@ -7,6 +7,7 @@ namespace STOCKCHARTXLib
 	public enum SeriesType
 	{
 		stCandleChart = 501,
+		stStockBarChart = 502,
 		stVolumeChart = 503
 	}
 }

@@ -124,12 +124,12 @@ ErrHandler:
     End Sub
 
     Public Sub mnuAddSymbols_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddSymbols.Click
-        ' Symbols are placed at fixed record indices on the "msft" series, using that bar's low or
+        ' Symbols are placed at fixed record indices on the symbol's series, using that bar's low or
         ' high as the Y value. The stop text is the low minus 1, so a low of 25.40 shows a stop of
         ' 24.40.
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 50), 50, STOCKCHARTXLib.SymbolType.soBuySymbolObject, "Buy 1", "Buy MSFT here" & vbCrLf & "and place stop at $" & CDec(StockChartX1.GetValue("msft.low", 50) - 1))
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.high", 55), 55, STOCKCHARTXLib.SymbolType.soSellSymbolObject, "Sell 1", "Sell MSFT NOW BEFORE YOU GO BROKE!!!")
-        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue("msft.low", 65), 65, STOCKCHARTXLib.SymbolType.soExitSymbolObject, "Exit 1", "EXIT!")
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue(StockChartX1.Symbol & ".low", 50), 50, STOCKCHARTXLib.SymbolType.soBuySymbolObject, "Buy 1", "Buy MSFT here" & vbCrLf & "and place stop at $" & CDec(StockChartX1.GetValue(StockChartX1.Symbol & ".low", 50) - 1))
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue(StockChartX1.Symbol & ".high", 55), 55, STOCKCHARTXLib.SymbolType.soSellSymbolObject, "Sell 1", "Sell MSFT NOW BEFORE YOU GO BROKE!!!")
+        StockChartX1.AddSymbolObject(0, StockChartX1.GetValue(StockChartX1.Symbol & ".low", 65), 65, STOCKCHARTXLib.SymbolType.soExitSymbolObject, "Exit 1", "EXIT!")
         StockChartX1.AddUserSymbolObject(STOCKCHARTXLib.SymbolType.soExitSymbolObject, "Test", "This is a user" & vbCrLf & "defined symbol")
     End Sub
 
@@ -141,8 +141,8 @@ ErrHandler:
         ' The bitmap, help and image paths use the current working directory, while the database
         ' paths use Application.StartupPath. These can differ when the program is started from
         ' another folder.
-        StockChartX1.AddSymbolObjectFromFile(0, StockChartX1.GetValue("msft.low", 25), 25, Environment.CurrentDirectory & "\smiley.bmp", "Smile", "This smiley is " & vbCrLf & Environment.CurrentDirectory & "\Smiley.bmp")
-        StockChartX1.AddSymbolObjectFromFile(0, StockChartX1.GetValue("msft.low", 40), 40, Environment.CurrentDirectory & "\Pin.bmp", "Pin", "")
+        StockChartX1.AddSymbolObjectFromFile(0, StockChartX1.GetValue(StockChartX1.Symbol & ".low", 25), 25, Environment.CurrentDirectory & "\smiley.bmp", "Smile", "This smiley is " & vbCrLf & Environment.CurrentDirectory & "\Smiley.bmp")
+        StockChartX1.AddSymbolObjectFromFile(0, StockChartX1.GetValue(StockChartX1.Symbol & ".low", 40), 40, Environment.CurrentDirectory & "\Pin.bmp", "Pin", "")
     End Sub
 
     Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
@@ -238,23 +238,27 @@ ErrHandler:
         Dim Panel As Integer
         Dim lastValue As Double
 
-        ' Paint events from panels other than the one holding "msft.close" are ignored.
-        Panel = StockChartX1.GetPanelBySeriesName("msft.close")
+        ' Paint events from panels other than the one holding the symbol's close are ignored.
+        Panel = StockChartX1.GetPanelBySeriesName(StockChartX1.Symbol & ".close")
         If Panel <> eventArgs.panel Then
             Exit Sub
         End If
         ' The last tick is redrawn only when real-time X labels are on, using the close of the
         ' last visible record.
         If StockChartX1.RealTimeXLabels Then
-            lastValue = StockChartX1.GetValue("msft.close", StockChartX1.LastVisibleRecord)
-            StockChartX1.ShowLastTick("msft.close", lastValue)
+            lastValue = StockChartX1.GetValue(StockChartX1.Symbol & ".close", StockChartX1.LastVisibleRecord)
+            StockChartX1.ShowLastTick(StockChartX1.Symbol & ".close", lastValue)
         End If
     End Sub
+
+    ' The indicator type of each item of cboIndicators, for cmdIndicator.
+    Private indicatorIDs As New List(Of Integer)
 
     Private Sub StockChartX1_EnumIndicator(ByVal sender As System.Object, ByVal e As AxSTOCKCHARTXLib._DStockChartXEvents_EnumIndicatorEvent) Handles StockChartX1.EnumIndicator
         ' Each enumeration event adds one item without checking for duplicates, so enumerating
         ' again repeats the entries.
         cboIndicators.Items.Add(e.indicatorName)
+        indicatorIDs.Add(e.indicatorID)
     End Sub
 
     Private Sub StockChartX1_EnumPriceStyle(ByVal sender As System.Object, ByVal e As AxSTOCKCHARTXLib._DStockChartXEvents_EnumPriceStyleEvent) Handles StockChartX1.EnumPriceStyle
@@ -437,6 +441,22 @@ ErrHandler:
         FillTextBox(query)
     End Sub
 
+    ''' <summary>
+    ''' Fills the company's fields from the caller's query: each box shows the column of its own
+    ''' name (cashdiv shows fcashdiv), dates as dd-MMM-yy. With several rows the last one stays.
+    ''' </summary>
+    Sub FillTextBox(ByVal Sqlstring As String)
+        Dim eodCn As OleDbConnection = GetEodConnection()
+        Dim CompanyReader As OleDbDataReader = New OleDbCommand(Sqlstring, eodCn).ExecuteReader
+        Do While CompanyReader.Read = True
+            For Each Field As TextBox In New TextBox() {stockdiv, cashdiv, nav, fdecdt, agm, frecdt, q3end, yend, eps, q3eps, hyend, hyeps, q1end, q1eps, spgovt, spins, spfrgn, spdir, sppub, category, puc, auc, securities, lyeps, lq3eps, lhyeps, lq1eps}
+                Dim Value As Object = CompanyReader.Item(If(Field Is cashdiv, "fcashdiv", Field.Name))
+                Field.Text = If(TypeOf Value Is Date, Format(Value, "dd-MMM-yy"), Value.ToString())
+            Next
+        Loop
+        eodCn.Close()
+    End Sub
+
     Private Sub frmMain_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         ' A failed size assignment is skipped, so the rest of the layout still runs.
         On Error Resume Next
@@ -484,6 +504,297 @@ ErrHandler:
         StockChartX3.Location = New Point(0, 0)
         StockChartX1.Location = New Point(0, 0)
         StockChartX2.Location = New Point(0, 0)
+    End Sub
+
+    Private Sub FMTStockChartX_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The sectors for the first list; choosing one lists its companies in ListBox1.
+        Dim eodCn As OleDbConnection = GetEodConnection()
+        Dim SectorReader As OleDbDataReader = New OleDbCommand("SELECT bseg FROM Sector order by bseg asc", eodCn).ExecuteReader
+        Do While SectorReader.Read = True
+            ListBox.Items.Add(SectorReader.Item("bseg"))
+        Loop
+        eodCn.Close()
+        ' The date saved by btndtsave: LoadData reads the prices after it.
+        Dim PfsCn As OleDbConnection = GetPfsDBConnection()
+        Dim OptionsReader As OleDbDataReader = New OleDbCommand("SELECT dt FROM options", PfsCn).ExecuteReader
+        Do While OptionsReader.Read = True
+            DateTimePicker1.Value = OptionsReader.Item("dt")
+        Loop
+        PfsCn.Close()
+        StockChartX1.EnumIndicators()
+        StockChartX1.EnumPriceStyles()
+    End Sub
+
+    Private Sub cboPriceStyles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboPriceStyles.SelectedIndexChanged
+        ' The items come from EnumPriceStyles in the control's order, so the index is the style.
+        StockChartX1.PriceStyle = cboPriceStyles.SelectedIndex
+        StockChartX1.Update()
+    End Sub
+
+    Private Sub cmdIndicator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIndicator.Click
+        ' The chosen indicator goes into a new panel; like the custom indicators, a second one of a
+        ' type is numbered ("Relative Strength Index 2").
+        Dim indicatorType As STOCKCHARTXLib.Indicator = indicatorIDs(cboIndicators.SelectedIndex)
+        Dim sName As String = cboIndicators.Text
+        Dim indicatorCount As Long = StockChartX1.GetIndicatorCountByType(indicatorType) + 1
+        If indicatorCount > 1 Then sName = sName & " " & indicatorCount
+        StockChartX1.AddIndicatorSeries(indicatorType, sName, StockChartX1.AddChartPanel(), True)
+        StockChartX1.Update()
+    End Sub
+
+    Private Sub cmdAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNew.Click
+        ' The new bar fills the free last slot of Data (see LoadData): the day after the last bar,
+        ' opening at the last close and closing at the price given.
+        Dim n As Integer = UBound(Data)
+        Data(n).jDate = Data(n - 1).jDate + 1
+        Data(n).OpenPrice = Data(n - 1).ClosePrice
+        Data(n).ClosePrice = Val(InputBox("Close price", cmdAddNew.Text, CStr(Data(n - 1).ClosePrice)))
+        Data(n).HighPrice = Math.Max(Data(n).OpenPrice, Data(n).ClosePrice)
+        Data(n).LowPrice = Math.Min(Data(n).OpenPrice, Data(n).ClosePrice)
+        ReDim Preserve Data(n + 1)
+        StockChartX1.AppendValue(StockChartX1.Symbol & ".open", Data(n).jDate, Data(n).OpenPrice)
+        StockChartX1.AppendValue(StockChartX1.Symbol & ".high", Data(n).jDate, Data(n).HighPrice)
+        StockChartX1.AppendValue(StockChartX1.Symbol & ".low", Data(n).jDate, Data(n).LowPrice)
+        StockChartX1.AppendValue(StockChartX1.Symbol & ".close", Data(n).jDate, Data(n).ClosePrice)
+        StockChartX1.AppendValue(StockChartX1.Symbol & ".volume", Data(n).jDate, Data(n).Volume)
+        StockChartX1.Update()
+    End Sub
+
+    Private Sub cmdTrendPenetration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTrendPenetration.Click
+        ' The trend line drawn next is watched: a close that crosses it raises TrendLinePenetration.
+        StockChartX1.AddUserTrendLine(cmdTrendPenetration.Text)
+        StockChartX1.AddTrendLineWatch(cmdTrendPenetration.Text, StockChartX1.Symbol & ".close")
+    End Sub
+
+    Private Sub StockChartX1_TrendLinePenetration(ByVal sender As System.Object, ByVal e As AxSTOCKCHARTXLib._DStockChartXEvents_TrendLinePenetrationEvent) Handles StockChartX1.TrendLinePenetration
+        MsgBox(e.seriesName & " crossed " & e.trendLineName & If(e.direction > 0, " upward", " downward"), MsgBoxStyle.Information, "Market Today")
+    End Sub
+
+    ' Opening an item's popup runs the same action as clicking it, as mnuTitles_Popup does.
+    Public Sub mnuItem_Popup(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbout.Popup, mnuAddHorizontalLine.Popup, mnuAddText.Popup, mnuAlign.Popup, mnuBackColor.Popup, mnuBarColor.Popup, mnuBarStyle.Popup, mnuContents.Popup, mnuCrosshairs.Popup, mnuDarvasBoxes.Popup, mnuDownColor.Popup, mnuExit.Popup, mnuForeColor.Popup, mnuGetMax.Popup, mnuGetMin.Popup, mnuGetSeriesValue.Popup, mnuGrid.Popup, mnuGridColor.Popup, mnuIndicatorValue.Popup, mnuLeftClickValuePanel.Popup, mnuRealtime.Popup, mnuRecordLabels.Popup, mnuReload.Popup, mnuResetYScale.Popup, mnuRightDrawingSpace.Popup, mnuScale.Popup, mnuScaleDecimals.Popup, mnuSeperatorBorders.Popup, mnuSeperators.Popup, mnuSeriesColor.Popup, mnuSetValue.Popup, mnuSetYScale.Popup, mnuThreeD.Popup, mnuUpColor.Popup, mnuWideCandles.Popup
+        CType(eventSender, MenuItem).PerformClick()
+    End Sub
+
+    Public Sub mnuReload_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuReload.Click
+        ' The chosen company is loaded again from the database.
+        ListBox1_SelectedIndexChanged(eventSender, eventArgs)
+    End Sub
+
+    Public Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+
+    Public Sub mnuScale_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuScale.Click
+        ' Item 0 is Semi-Log, item 1 Linear; only the chosen one is checked.
+        Dim Index As Short = mnuScale.GetIndex(eventSender)
+        _mnuScale_0.Checked = (Index = 0)
+        _mnuScale_1.Checked = (Index = 1)
+        StockChartX1.SemiLogScale = (Index = 0)
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuAlign_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAlign.Click
+        ' Item 0 puts the scale on the right, item 1 on the left.
+        Dim Index As Short = mnuAlign.GetIndex(eventSender)
+        _mnuAlign_0.Checked = (Index = 0)
+        _mnuAlign_1.Checked = (Index = 1)
+        StockChartX1.ScaleAlignment = If(Index = 0, STOCKCHARTXLib.ScaleAlignmentType.scAlignRight, STOCKCHARTXLib.ScaleAlignmentType.scLeft)
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuGrid_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGrid.Click
+        ' Each item toggles its own grid: item 0 the X grid, item 1 the Y grid.
+        If mnuGrid.GetIndex(eventSender) = 0 Then
+            _mnuGrid_0.Checked = Not StockChartX1.XGrid
+            StockChartX1.XGrid = _mnuGrid_0.Checked
+        Else
+            _mnuGrid_1.Checked = Not StockChartX1.YGrid
+            StockChartX1.YGrid = _mnuGrid_1.Checked
+        End If
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuScaleDecimals_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuScaleDecimals.Click
+        StockChartX1.ScalePrecision = Val(InputBox("Decimal places on the scale", "", CStr(StockChartX1.ScalePrecision)))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuRightDrawingSpace_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuRightDrawingSpace.Click
+        StockChartX1.RightDrawingSpacePixels = Val(InputBox("Space right of the last bar, in pixels", "", CStr(StockChartX1.RightDrawingSpacePixels)))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuRealtime_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuRealtime.Click
+        ' In real-time mode the paint handler marks the last close with a tick.
+        mnuRealtime.Checked = Not StockChartX1.RealTimeXLabels
+        StockChartX1.RealTimeXLabels = mnuRealtime.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuRecordLabels_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuRecordLabels.Click
+        mnuRecordLabels.Checked = Not StockChartX1.ShowRecordsForXLabels
+        StockChartX1.ShowRecordsForXLabels = mnuRecordLabels.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuSeperators_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSeperators.Click
+        mnuSeperators.Checked = Not StockChartX1.HorizontalSeparators
+        StockChartX1.HorizontalSeparators = mnuSeperators.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuSeperatorBorders_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSeperatorBorders.Click
+        mnuSeperatorBorders.Checked = Not StockChartX1.PanelBorders
+        StockChartX1.PanelBorders = mnuSeperatorBorders.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuLeftClickValuePanel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuLeftClickValuePanel.Click
+        mnuLeftClickValuePanel.Checked = Not StockChartX1.ValuePanel
+        StockChartX1.ValuePanel = mnuLeftClickValuePanel.Checked
+    End Sub
+
+    Public Sub mnuSetYScale_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSetYScale.Click
+        ' The price panel keeps the scale given until Reset Y Scale.
+        Dim Max As Double = Val(InputBox("Top of the price scale", "", CStr(StockChartX1.GetMaxValue(StockChartX1.Symbol & ".high"))))
+        Dim Min As Double = Val(InputBox("Bottom of the price scale", "", CStr(StockChartX1.GetMinValue(StockChartX1.Symbol & ".low"))))
+        StockChartX1.SetYScale(0, Max, Min)
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuCrosshairs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuCrosshairs.Click
+        mnuCrosshairs.Checked = Not StockChartX1.CrossHairs
+        StockChartX1.CrossHairs = mnuCrosshairs.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuAddHorizontalLine_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddHorizontalLine.Click
+        ' A line across the price panel at the value given, the last close by default.
+        StockChartX1.AddHorizontalLine(0, Val(InputBox("Value", "", CStr(StockChartX1.GetValue(StockChartX1.Symbol & ".close", StockChartX1.RecordCount)))))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuAddText_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAddText.Click
+        ' The text goes where the chart is clicked next.
+        StockChartX1.AddUserTextObject(CStr(Date.Now), InputBox("Text", "", ""))
+    End Sub
+
+    Public Sub mnuForeColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuForeColor.Click
+        StockChartX1.ChartForeColor = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuBackColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBackColor.Click
+        StockChartX1.ChartBackColor = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuGridColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGridColor.Click
+        StockChartX1.GridColor = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuUpColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuUpColor.Click
+        StockChartX1.UpColor = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuDownColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDownColor.Click
+        StockChartX1.DownColor = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuSeriesColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSeriesColor.Click
+        StockChartX1.SeriesColor(StockChartX1.Symbol & ".close") = ColorTranslator.ToOle(GetColor())
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuBarColor_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBarColor.Click
+        ' Only the current bar (the middle one, see LoadChart) gets the colour.
+        StockChartX1.BarColor(currentBar, StockChartX1.Symbol & ".close") = ColorTranslator.ToOle(GetColor())
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub MenuItem1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuItem1.Click
+        StockChartX1.BackGradientTop = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuGradientBottom_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGradientBottom.Click
+        StockChartX1.BackGradientBottom = GetColor()
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuGradientValueView_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGradientValueView.Click
+        ' The top colour of the box that a left click shows.
+        StockChartX1.ValueViewGradientTop = GetColor()
+    End Sub
+
+    Public Sub mnuThreeD_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuThreeD.Click
+        mnuThreeD.Checked = Not StockChartX1.ThreeDStyle
+        StockChartX1.ThreeDStyle = mnuThreeD.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuBarStyle_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuBarStyle.Click
+        ' Item 0 draws the prices as bars, item 1 as candles.
+        Dim Index As Short = mnuBarStyle.GetIndex(eventSender)
+        _mnuBarStyle_0.Checked = (Index = 0)
+        _mnuBarStyle_1.Checked = (Index = 1)
+        StockChartX1.SetSeriesType(StockChartX1.Symbol & ".close", If(Index = 0, STOCKCHARTXLib.SeriesType.stStockBarChart, STOCKCHARTXLib.SeriesType.stCandleChart))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuWideCandles_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuWideCandles.Click
+        mnuWideCandles.Checked = Not StockChartX1.WideCandles
+        StockChartX1.WideCandles = mnuWideCandles.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuDarvasBoxes_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDarvasBoxes.Click
+        mnuDarvasBoxes.Checked = Not StockChartX1.DarvasBoxes
+        StockChartX1.DarvasBoxes = mnuDarvasBoxes.Checked
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuSeriesUpDownColors_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSeriesUpDownColors.Click
+        ' The first colour asked for is for rising bars, the second for falling ones.
+        StockChartX1.SetSeriesUpDownColors(StockChartX1.Symbol & ".close", ColorTranslator.ToOle(GetColor()), ColorTranslator.ToOle(GetColor()))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuGetMax_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGetMax.Click
+        MsgBox("Highest high: " & StockChartX1.GetMaxValue(StockChartX1.Symbol & ".high"), MsgBoxStyle.Information, mnuGetMax.Text)
+    End Sub
+
+    Public Sub mnuGetMin_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGetMin.Click
+        MsgBox("Lowest low: " & StockChartX1.GetMinValue(StockChartX1.Symbol & ".low"), MsgBoxStyle.Information, mnuGetMin.Text)
+    End Sub
+
+    Public Sub mnuGetSeriesValue_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuGetSeriesValue.Click
+        ' Records count from 1; the current bar is offered.
+        Dim Record As Integer = Val(InputBox("Record", "", CStr(currentBar)))
+        MsgBox("Close at record " & Record & ": " & StockChartX1.GetValue(StockChartX1.Symbol & ".close", Record), MsgBoxStyle.Information, mnuGetSeriesValue.Text)
+    End Sub
+
+    Public Sub mnuSetValue_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSetValue.Click
+        Dim Record As Integer = Val(InputBox("Record", "", CStr(currentBar)))
+        StockChartX1.SetValue(StockChartX1.Symbol & ".close", Record, Val(InputBox("Close at record " & Record, "", CStr(StockChartX1.GetValue(StockChartX1.Symbol & ".close", Record)))))
+        StockChartX1.Update()
+    End Sub
+
+    Public Sub mnuIndicatorValue_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuIndicatorValue.Click
+        ' The last value of the indicator named as on the chart.
+        Dim Name As String = InputBox("Indicator", "", "RSI")
+        MsgBox(Name & " at the last bar: " & StockChartX1.GetValue(Name, StockChartX1.RecordCount), MsgBoxStyle.Information, mnuIndicatorValue.Text)
+    End Sub
+
+    Public Sub mnuAbout_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuAbout.Click
+        MsgBox(Me.Text, MsgBoxStyle.Information, mnuAbout.Text)
+    End Sub
+
+    Public Sub mnuContents_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuContents.Click
+        StockChartX1.ShowHelp(Environment.CurrentDirectory & "\TA.chm", 0)
     End Sub
 
 End Class

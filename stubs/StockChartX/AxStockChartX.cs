@@ -40,7 +40,7 @@ namespace AxSTOCKCHARTXLib
 	public class AxStockChartX : Control, ISupportInitialize
 	{
 		[Serializable]
-		private class Panel { public int? Y1; public int Top, Bottom; public double Min, Max; }
+		private class Panel { public int? Y1; public int Top, Bottom; public double Min, Max; public double? UserMin, UserMax; }
 
 		[Serializable]
 		private class Series
@@ -51,6 +51,8 @@ namespace AxSTOCKCHARTXLib
 			public List<double> Values = new List<double>();
 			// IndPropInt / IndPropStr / AddCustomIndDlgIndProp* parameters, by number from 1.
 			public Dictionary<int, object> Params = new Dictionary<int, object>();
+			// BarColor: the colour of single bars, by record from 0.
+			public Dictionary<int, Color> BarColors = new Dictionary<int, Color>();
 			// MACD's "Signal" series and the Stochastic Oscillator's "%K" series.
 			public Series Child;
 		}
@@ -76,6 +78,18 @@ namespace AxSTOCKCHARTXLib
 			{ Indicator.indMACDHistogram, "MACD Histogram" }, { Indicator.indCustomIndicator, "Custom Indicator" }
 		};
 
+		// The defaults of the parameter dialog that AddIndicatorSeries opens when userParams is set
+		// (parameters 1, 2, ...; text is put after the symbol: "" is the symbol, ".close" its close).
+		private static readonly Dictionary<Indicator, object[]> dialogDefaults = new Dictionary<Indicator, object[]>
+		{
+			{ Indicator.indSimpleMovingAverage, new object[] { ".close", 14 } }, { Indicator.indWilliamsPctR, new object[] { "", 14 } },
+			{ Indicator.indVolumeOscillator, new object[] { ".volume", 14, 28 } }, { Indicator.indMACD, new object[] { "", 26, 13, 9 } },
+			{ Indicator.indCommodityChannelIndex, new object[] { "", 14 } }, { Indicator.indBollingerBands, new object[] { ".close", 14, 2 } },
+			{ Indicator.indMoneyFlowIndex, new object[] { "", ".volume", 14 } }, { Indicator.indRelativeStrengthIndex, new object[] { ".close", 14 } },
+			{ Indicator.indStochasticOscillator, new object[] { "", 9, 3, 9 } }, { Indicator.indStochasticMomentumIndex, new object[] { "", 13, 25, 2, 9 } },
+			{ Indicator.indMACDHistogram, new object[] { "", 26, 13, 9 } }
+		};
+
 		private readonly AxStockChartXEventMulticaster sink;
 		private List<Panel> panels = new List<Panel>();
 		private List<Series> series = new List<Series>();
@@ -85,8 +99,11 @@ namespace AxSTOCKCHARTXLib
 		private bool dirty, zoomed, zoomPending;
 		private int first, last;
 		private ChartObject pending;
-		private Point dragStart;
+		private Point dragStart, mouse;
 		private bool dragging;
+		private int infoRecord = -1;
+		// AddTrendLineWatch: trend line name and series name.
+		private readonly List<KeyValuePair<string, string>> watches = new List<KeyValuePair<string, string>>();
 
 		public AxStockChartX()
 		{
@@ -104,6 +121,8 @@ namespace AxSTOCKCHARTXLib
 				(n, t, v) => FindObject(n, t).Fill = (int)v);
 			ObjectZOrder = new ChartProperty<string, ObjectType, ZOrder>((n, t) => (ZOrder)FindObject(n, t).Z,
 				(n, t, v) => FindObject(n, t).Z = (int)v);
+			BarColor = new ChartProperty<int, string, int>((r, n) => Find(n) != null && Find(n).BarColors.ContainsKey(r - 1) ? ColorTranslator.ToOle(Find(n).BarColors[r - 1]) : 0,
+				(r, n, v) => { if (Find(n) != null) Find(n).BarColors[r - 1] = ColorTranslator.FromOle(v); Invalidate(); });
 		}
 
 		public AxHost.State OcxState { get; set; }
@@ -114,7 +133,21 @@ namespace AxSTOCKCHARTXLib
 		public bool DisplayTitles { get; set; }
 		public bool ThreeDStyle { get; set; }
 		public bool XGrid { get; set; }
-		public bool HorizontalSeparators { get; set; }
+		public bool HorizontalSeparators { get; set; } = true;
+		public bool PanelBorders { get; set; }
+		public bool YGrid { get; set; }
+		public bool CrossHairs { get; set; }
+		public bool ShowRecordsForXLabels { get; set; }
+		public bool ValuePanel { get; set; } = true;
+		public bool SemiLogScale { get; set; }
+		public bool WideCandles { get; set; }
+		public bool DarvasBoxes { get; set; }
+		public int ScalePrecision { get; set; } = 2;
+		public int PriceStyle { get; set; }
+		public Color GridColor { get; set; } = Color.DimGray;
+		public Color BackGradientBottom { get; set; } = Color.Empty;
+		public Color ValueViewGradientTop { get; set; } = Color.Empty;
+		public ChartProperty<int, string, int> BarColor { get; private set; }
 		public bool RealTimeXLabels { get; set; }
 		public int RightDrawingSpacePixels { get; set; }
 		public string VolumePostfixLetter { get; set; }
@@ -190,6 +223,9 @@ namespace AxSTOCKCHARTXLib
 		{
 			Series s = new Series { Name = name, Type = 0, Panel = panel, Indicator = (int)type };
 			series.Add(s);
+			object[] d;
+			if (userParams && dialogDefaults.TryGetValue(type, out d))
+				for (int i = 0; i < d.Length; i++) s.Params[i + 1] = d[i] is string ? Symbol + d[i] : d[i];
 			if (type == Indicator.indMACD || type == Indicator.indStochasticOscillator)
 			{
 				s.Child = new Series { Name = name + (type == Indicator.indMACD ? " Signal" : " %K"), Panel = panel, Color = Color.Orange };
@@ -211,6 +247,48 @@ namespace AxSTOCKCHARTXLib
 			while (s.Values.Count <= r) s.Values.Add(double.NaN);
 			s.Values[r] = value;
 			dirty = true;
+			// A watched trend line (extended beyond its ends) that this value crosses.
+			foreach (KeyValuePair<string, string> w in watches)
+			{
+				ChartObject t = FindObject(w.Key, ObjectType.TREND_LINE_OBJECT);
+				if (t == null || t.R1 == t.R2 || r < 1 || !string.Equals(w.Value, name, StringComparison.OrdinalIgnoreCase)) continue;
+				Func<int, double> line = x => t.V1 + (t.V2 - t.V1) * (x - t.R1) / (t.R2 - t.R1);
+				if (Math.Sign(s.Values[r - 1] - line(r - 1)) != Math.Sign(value - line(r)))
+					sink.TrendLinePenetration(t.Name, s.Name, (short)Math.Sign(value - line(r)));
+			}
+		}
+
+		public void AddTrendLineWatch(string trendLine, string seriesName)
+		{
+			KeyValuePair<string, string> w = new KeyValuePair<string, string>(trendLine, seriesName);
+			if (!watches.Contains(w)) watches.Add(w);
+		}
+
+		public void SetValue(string name, int record, double value)
+		{
+			Series s = Find(name);
+			if (s == null || record < 1 || record > s.Values.Count) return;
+			s.Values[record - 1] = value;
+			dirty = true;
+			Invalidate();
+		}
+
+		public double GetMaxValue(string name) { return Extreme(name, Math.Max); }
+		public double GetMinValue(string name) { return Extreme(name, Math.Min); }
+
+		private double Extreme(string name, Func<double, double, double> f)
+		{
+			if (dirty) Calculate();
+			double r = double.NaN;
+			if (Find(name) != null) foreach (double v in Find(name).Values) if (Real(v)) r = double.IsNaN(r) ? v : f(r, v);
+			return double.IsNaN(r) ? 0 : r;
+		}
+
+		// The bar style of a symbol's close series: stCandleChart (candles) or stStockBarChart (bars).
+		public void SetSeriesType(string name, SeriesType type)
+		{
+			if (Find(name) != null) Find(name).Type = (int)type;
+			Invalidate();
 		}
 
 		/// <summary>The value of a series at a record (1 to RecordCount); 0 where it has none.</summary>
@@ -308,8 +386,9 @@ namespace AxSTOCKCHARTXLib
 
 		public void EnumPriceStyles()
 		{
-			// The one price style the stand-in draws.
+			// The price styles the stand-in draws.
 			sink.EnumPriceStyle("Bar Chart", 0);
+			sink.EnumPriceStyle("Heikin Ashi", 1);
 		}
 
 		public void EnumSeries()
@@ -340,8 +419,30 @@ namespace AxSTOCKCHARTXLib
 			Invalidate();
 		}
 
-		// The value scales always fit the visible values, so there is no user scale to reset.
-		public void ResetYScale(int panel) { Invalidate(); }
+		// The value scales fit the visible values unless SetYScale fixes a panel's scale.
+		public void SetYScale(int panel, double max, double min)
+		{
+			if (panel >= 0 && panel < panels.Count) { panels[panel].UserMax = max; panels[panel].UserMin = min; }
+			Invalidate();
+		}
+
+		public void ResetYScale(int panel)
+		{
+			if (panel >= 0 && panel < panels.Count) panels[panel].UserMax = panels[panel].UserMin = null;
+			Invalidate();
+		}
+
+		public void AddHorizontalLine(int panel, double value)
+		{
+			objects.Add(new ChartObject { Type = ObjectType.HORIZ_LINE_ITEM, Panel = panel, R1 = 0, R2 = dates.Count - 1, V1 = value, V2 = value, Name = value.ToString() });
+			Invalidate();
+		}
+
+		public void AddUserTextObject(string name, string text)
+		{
+			pending = new ChartObject { Type = ObjectType.TEXT_OBJECT, Name = name, Text = text };
+			Cursor = Cursors.Cross;
+		}
 
 		public void ShowLastTick(string name, double value)
 		{
@@ -599,8 +700,14 @@ namespace AxSTOCKCHARTXLib
 		private float BarWidth { get { return DataArea().Width / (float)Math.Max(1, Last - First + 1); } }
 		private float X(double record) { return DataArea().Left + (float)(record - First + 0.5) * BarWidth; }
 		private int RecordAt(int x) { return Math.Max(First, Math.Min(Last, First + (int)((x - DataArea().Left) / BarWidth))); }
-		private float Y(Panel p, double v) { return (float)(p.Bottom - 3 - (v - p.Min) / (p.Max - p.Min) * (p.Bottom - p.Top - 18)); }
-		private double ValueAt(Panel p, int y) { return p.Min + (p.Bottom - 3 - y) * (p.Max - p.Min) / (p.Bottom - p.Top - 18); }
+		// SemiLogScale: a panel of positive values is scaled by the logarithm of the value.
+		private double T(Panel p, double v) { return SemiLogScale && p.Min > 0 ? Math.Log(v) : v; }
+		private float Y(Panel p, double v) { return (float)(p.Bottom - 3 - (T(p, v) - T(p, p.Min)) / (T(p, p.Max) - T(p, p.Min)) * (p.Bottom - p.Top - 18)); }
+		private double ValueAt(Panel p, int y)
+		{
+			double t = T(p, p.Min) + (p.Bottom - 3 - y) * (T(p, p.Max) - T(p, p.Min)) / (p.Bottom - p.Top - 18);
+			return SemiLogScale && p.Min > 0 ? Math.Exp(t) : t;
+		}
 		private int PanelAt(int y) { return panels.FindIndex(p => y >= p.Top && y < p.Bottom); }
 		private static bool Real(double v) { return !double.IsNaN(v) && !double.IsInfinity(v); }
 
@@ -632,6 +739,7 @@ namespace AxSTOCKCHARTXLib
 						p.Max = Math.Max(p.Max, 0);
 					}
 				}
+				if (p.UserMax != null) { p.Min = p.UserMin.Value; p.Max = p.UserMax.Value; }
 				if (p.Min > p.Max) { p.Min = 0; p.Max = 1; }
 				if (p.Min == p.Max) { p.Min -= 1; p.Max += 1; }
 			}
@@ -641,9 +749,10 @@ namespace AxSTOCKCHARTXLib
 		{
 			ArrangePanels();
 			Rectangle all = new Rectangle(0, 0, Math.Max(1, Width), Math.Max(1, Height)), area = DataArea();
-			if (BackGradientTop.IsEmpty) g.Clear(ChartBackColor);
-			else using (LinearGradientBrush b = new LinearGradientBrush(all, BackGradientTop, ChartBackColor, 90f)) g.FillRectangle(b, all);
-			using (Pen fore = new Pen(ChartForeColor))
+			if (BackGradientTop.IsEmpty && BackGradientBottom.IsEmpty) g.Clear(ChartBackColor);
+			else using (LinearGradientBrush b = new LinearGradientBrush(all, BackGradientTop.IsEmpty ? ChartBackColor : BackGradientTop,
+				BackGradientBottom.IsEmpty ? ChartBackColor : BackGradientBottom, 90f)) g.FillRectangle(b, all);
+			using (Pen fore = new Pen(ChartForeColor), grid = new Pen(GridColor))
 			using (Brush text = new SolidBrush(ChartForeColor))
 			{
 				DrawObjects(g, true);
@@ -652,12 +761,14 @@ namespace AxSTOCKCHARTXLib
 				{
 					Panel p = panels[i];
 					if (p.Bottom - p.Top < 20) continue;
-					g.DrawLine(fore, 0, p.Bottom, Width, p.Bottom);
+					if (HorizontalSeparators) g.DrawLine(fore, 0, p.Bottom, Width, p.Bottom);
+					if (PanelBorders) g.DrawRectangle(fore, area.Left, p.Top, area.Width - 1, p.Bottom - p.Top - 1);
 					bool volume = series.Exists(s => s.Panel == i && s.Type == (int)SeriesType.stVolumeChart);
 					for (int k = 0; k <= 2; k++)
 					{
 						double v = p.Min + (p.Max - p.Min) * k / 2;
-						g.DrawString(v.ToString("0.##") + (volume ? VolumePostfixLetter : ""), Font, text, scaleX, Y(p, v) - 7);
+						g.DrawString(v.ToString("0." + new string('#', Math.Max(0, ScalePrecision))) + (volume ? VolumePostfixLetter : ""), Font, text, scaleX, Y(p, v) - 7);
+						if (YGrid) g.DrawLine(grid, area.Left, Y(p, v), area.Right, Y(p, v));
 					}
 					float titleX = area.Left + 2;
 					foreach (Series s in series.FindAll(s => s.Panel == i))
@@ -676,8 +787,8 @@ namespace AxSTOCKCHARTXLib
 				for (float x = area.Left; x < area.Right && Last >= 0; x += 100)
 				{
 					int r = RecordAt((int)x);
-					g.DrawString(DateTime.FromOADate(dates[r] - 2415018.5).ToString("dd-MMM-yy"), Font, text, X(r) - 20, area.Bottom + 1);
-					if (XGrid) g.DrawLine(Pens.DimGray, X(r), 0, X(r), area.Bottom);
+					g.DrawString(ShowRecordsForXLabels ? (r + 1).ToString() : DateTime.FromOADate(dates[r] - 2415018.5).ToString("dd-MMM-yy"), Font, text, X(r) - 20, area.Bottom + 1);
+					if (XGrid) g.DrawLine(grid, X(r), 0, X(r), area.Bottom);
 				}
 				foreach (KeyValuePair<string, double> t in lastTicks)
 				{
@@ -685,28 +796,67 @@ namespace AxSTOCKCHARTXLib
 					if (s != null && s.Panel < panels.Count) g.DrawLine(fore, area.Right - 8, Y(panels[s.Panel], t.Value), area.Right, Y(panels[s.Panel], t.Value));
 				}
 				DrawObjects(g, false);
+				if (CrossHairs)
+				{
+					g.DrawLine(fore, mouse.X, 0, mouse.X, area.Bottom);
+					g.DrawLine(fore, area.Left, mouse.Y, area.Right, mouse.Y);
+				}
+				// ValuePanel: while the left button is down, a box with the values of the record under it.
+				if (infoRecord >= 0 && infoRecord < dates.Count)
+				{
+					string info = DateTime.FromOADate(dates[infoRecord] - 2415018.5).ToString("dd-MMM-yy");
+					foreach (Series s in series)
+						if (infoRecord < s.Values.Count && Real(s.Values[infoRecord])) info += "\n" + s.Name + ": " + s.Values[infoRecord].ToString("0.##");
+					RectangleF box = new RectangleF(new PointF(X(infoRecord) + 8, 4), g.MeasureString(info, Font));
+					using (Brush b = new LinearGradientBrush(box, ValueViewGradientTop.IsEmpty ? ChartBackColor : ValueViewGradientTop, ChartBackColor, 90f))
+						g.FillRectangle(b, box);
+					g.DrawRectangle(fore, box.X, box.Y, box.Width, box.Height);
+					g.DrawString(info, Font, text, box.Location);
+				}
 			}
+			if (ThreeDStyle) ControlPaint.DrawBorder3D(g, all);
 		}
 
 		private void DrawSeries(Graphics g, Panel p, Series s, Color color)
 		{
 			float w = BarWidth;
-			if (s.Type == (int)SeriesType.stCandleChart)
+			if (s.Type == (int)SeriesType.stCandleChart || s.Type == (int)SeriesType.stStockBarChart)
 			{
 				string symbol = s.Name.Substring(0, s.Name.Length - ".close".Length);
 				double[] o = Values(symbol + ".open"), h = Values(symbol + ".high"), l = Values(symbol + ".low"), c = Values(s.Name);
+				for (int r = 0; r < c.Length; r++)
+				{
+					if (!Real(o[r])) o[r] = c[r];
+					if (!Real(h[r])) h[r] = c[r];
+					if (!Real(l[r])) l[r] = c[r];
+					// Heikin Ashi: the close is the bar's mean, the open the middle of the previous Heikin Ashi body.
+					if (PriceStyle != 1 || !Real(c[r])) continue;
+					double ho = r > 0 && Real(c[r - 1]) ? (o[r - 1] + c[r - 1]) / 2 : o[r], hc = (o[r] + h[r] + l[r] + c[r]) / 4;
+					h[r] = Math.Max(h[r], Math.Max(ho, hc));
+					l[r] = Math.Min(l[r], Math.Min(ho, hc));
+					o[r] = ho;
+					c[r] = hc;
+				}
+				float half = w * (WideCandles ? 0.45f : 0.3f);
 				for (int r = First; r <= Last; r++)
 				{
 					if (!Real(c[r])) continue;
-					double open = Real(o[r]) ? o[r] : c[r], high = Real(h[r]) ? h[r] : c[r], low = Real(l[r]) ? l[r] : c[r];
-					float x = X(r);
-					using (Pen pen = new Pen(c[r] >= open ? UpColor : DownColor, s.Weight))
+					Color bar;
+					if (!s.BarColors.TryGetValue(r, out bar)) bar = c[r] >= o[r] ? (s.Up.IsEmpty ? UpColor : s.Up) : (s.Down.IsEmpty ? DownColor : s.Down);
+					float x = X(r), top = Math.Min(Y(p, o[r]), Y(p, c[r]));
+					using (Pen pen = new Pen(bar, s.Weight))
+					using (Brush b = new SolidBrush(bar))
 					{
-						g.DrawLine(pen, x, Y(p, high), x, Y(p, low));
-						g.DrawLine(pen, x - w / 3, Y(p, open), x, Y(p, open));
-						g.DrawLine(pen, x, Y(p, c[r]), x + w / 3, Y(p, c[r]));
+						g.DrawLine(pen, x, Y(p, h[r]), x, Y(p, l[r]));
+						if (s.Type == (int)SeriesType.stCandleChart) g.FillRectangle(b, x - half, top, 2 * half, Math.Max(1, Math.Max(Y(p, o[r]), Y(p, c[r])) - top));
+						else
+						{
+							g.DrawLine(pen, x - half, Y(p, o[r]), x, Y(p, o[r]));
+							g.DrawLine(pen, x, Y(p, c[r]), x + half, Y(p, c[r]));
+						}
 					}
 				}
+				if (DarvasBoxes) DrawDarvasBoxes(g, p, h, l, c);
 				return;
 			}
 			for (int r = First; r <= Last && r < s.Values.Count; r++)
@@ -724,6 +874,22 @@ namespace AxSTOCKCHARTXLib
 					Color c = v >= before && !s.Up.IsEmpty ? s.Up : v < before && !s.Down.IsEmpty ? s.Down : color;
 					using (Pen pen = new Pen(c, s.Weight)) g.DrawLine(pen, X(r - 1), Y(p, before), X(r), Y(p, v));
 				}
+			}
+		}
+
+		// Darvas boxes: a high that the next three highs stay under is a box top, the lowest low of
+		// those three bars its bottom; the box lasts until a close leaves it.
+		private void DrawDarvasBoxes(Graphics g, Panel p, double[] h, double[] l, double[] c)
+		{
+			for (int i = 0; i + 3 < c.Length; i++)
+			{
+				if (!(h[i] >= h[i + 1] && h[i] >= h[i + 2] && h[i] >= h[i + 3])) continue;
+				double bottom = Math.Min(l[i + 1], Math.Min(l[i + 2], l[i + 3]));
+				int k = i + 4;
+				while (k < c.Length && c[k] <= h[i] && c[k] >= bottom) k++;
+				using (Pen pen = new Pen(Color.DodgerBlue))
+					g.DrawRectangle(pen, X(i), Y(p, h[i]), X(Math.Min(k, c.Length - 1)) - X(i), Y(p, bottom) - Y(p, h[i]));
+				i = k - 1;
 			}
 		}
 
@@ -754,6 +920,7 @@ namespace AxSTOCKCHARTXLib
 						g.FillPolygon(brush, new[] { new PointF(a.X, a.Y + 2 * d), new PointF(a.X - 5, a.Y + 10 * d), new PointF(a.X + 5, a.Y + 10 * d) });
 					}
 					else if (o.Type == ObjectType.SYMBOL_OBJECT) g.DrawLine(pen, a.X - 5, a.Y, a.X + 5, a.Y);
+					else if (o.Type == ObjectType.TEXT_OBJECT) g.DrawString(o.Text, Font, brush, a);
 					else if (o.Type == ObjectType.LINE_STUDY_OBJECT && o.Kind == (int)StudyType.lsEllipse) g.DrawEllipse(pen, b);
 					else if (o.Type == ObjectType.LINE_STUDY_OBJECT && o.Kind == (int)StudyType.lsRectangle && o.Fill == 1) g.FillRectangle(brush, b);
 					else if (o.Type == ObjectType.LINE_STUDY_OBJECT && o.Kind == (int)StudyType.lsRectangle) g.DrawRectangle(pen, b.X, b.Y, b.Width, b.Height);
@@ -796,11 +963,19 @@ namespace AxSTOCKCHARTXLib
 				sink.ItemLeftClick(type, name, e.X, e.Y);
 				if (type == ObjectType.SERIES_ITEM) sink.SelectSeries(name);
 			}
+			if (!dragging && ValuePanel && e.Button == MouseButtons.Left && dates.Count > 0)
+			{
+				infoRecord = RecordAt(e.X);
+				Invalidate();
+				sink.ShowInfoPanel();
+			}
 		}
 
 		protected override void OnMouseUp(MouseEventArgs e)
 		{
 			base.OnMouseUp(e);
+			infoRecord = -1;
+			Invalidate();
 			int i = PanelAt(dragStart.Y);
 			if (!dragging || (!zoomPending && i < 0)) return;
 			dragging = false;
@@ -830,6 +1005,8 @@ namespace AxSTOCKCHARTXLib
 			ObjectType type;
 			string name;
 			sink.MouseMove(e.X, e.Y, RecordAt(e.X) + 1);
+			mouse = e.Location;
+			if (CrossHairs) Invalidate();
 			if (Hit(e.Location, out type, out name)) sink.ItemMouseMove(type, name, e.X, e.Y);
 		}
 

@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft.VisualBasic.Compatibility.VB6.MenuItemArray (the VB6 compatibility
 ' library is not to be had here): only the members that FMTStockChartX's designer and handlers use.
 ' Each MenuItem given to SetIndex gets that index, and its Click is raised as the array's Click
-' with the clicked MenuItem as sender.
+' with the clicked MenuItem as sender, and its Popup as the array's Popup.
 Imports System.ComponentModel
 Imports System.Windows.Forms
 
@@ -14,13 +14,17 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
         Private ReadOnly indexes As New Dictionary(Of MenuItem, Short)
 
         Public Event Click As EventHandler
+        Public Event Popup As EventHandler
 
         Public Sub New(ByVal container As IContainer)
             container.Add(Me)
         End Sub
 
         Public Sub SetIndex(ByVal item As MenuItem, ByVal index As Short)
-            If Not indexes.ContainsKey(item) Then AddHandler item.Click, AddressOf ItemClick
+            If Not indexes.ContainsKey(item) Then
+                AddHandler item.Click, AddressOf ItemClick
+                AddHandler item.Popup, AddressOf ItemPopup
+            End If
             indexes(item) = index
         End Sub
 
@@ -30,6 +34,10 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
 
         Private Sub ItemClick(ByVal sender As Object, ByVal e As EventArgs)
             RaiseEvent Click(sender, e)
+        End Sub
+
+        Private Sub ItemPopup(ByVal sender As Object, ByVal e As EventArgs)
+            RaiseEvent Popup(sender, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
