@@ -57,8 +57,8 @@ Namespace Global.System.Data.OleDb
         Private Function Run(Of T)(work As Func(Of SqliteCommand, T)) As T
             Try
                 Dim c As New SqliteCommand(Translate(CommandText, Connection), Connection.Inner)
-                For Each p In Parameters
-                    c.Parameters.Add(New SqliteParameter With {.Value = ToStore(p.Value, p.OleDbType = OleDbType.Date)})
+                For i = 0 To Parameters.Count - 1
+                    c.Parameters.Add(New SqliteParameter("@p" & i, ToStore(Parameters(i).Value, Parameters(i).OleDbType = OleDbType.Date)))
                 Next
                 Return work(c)
             Catch ex As SqliteException
@@ -87,9 +87,16 @@ Namespace Global.System.Data.OleDb
             ' #date# literals (the code writes them US-style, month first) and quoted date text
             sql = Regex.Replace(sql, "#([^#]+)#", Function(m) "'" & CStr(ToStore(m.Groups(1).Value, True)) & "'")
             sql = Regex.Replace(sql, "'([^']*)'", Function(m) "'" & CStr(ToStore(m.Groups(1).Value, False)) & "'")
+            ' '?' placeholders bind by position; naming them lets BETWEEN below use one twice
+            Dim n = 0
+            sql = Regex.Replace(sql, "'[^']*'|\?", Function(m)
+                                                        If m.Value <> "?" Then Return m.Value
+                                                        n += 1
+                                                        Return "@p" & (n - 1)
+                                                    End Function)
             sql = Regex.Replace(sql, "\bval\(([^()]*)\)", "CAST($1 AS REAL)", RegexOptions.IgnoreCase)
             ' Jet takes BETWEEN's bounds in either order
-            sql = Regex.Replace(sql, "\bbetween\s+('[^']*'|\?|[-\w.]+(?:\([^()]*\))?)\s+and\s+('[^']*'|\?|[-\w.]+(?:\([^()]*\))?)",
+            sql = Regex.Replace(sql, "\bbetween\s+('[^']*'|@?[-\w.]+(?:\([^()]*\))?)\s+and\s+('[^']*'|@?[-\w.]+(?:\([^()]*\))?)",
                                 "BETWEEN min($1, $2) AND max($1, $2)", RegexOptions.IgnoreCase)
             ' TOP n -> LIMIT n at the end of that SELECT (its closing parenthesis or the end)
             Dim tops = Regex.Matches(sql, "\bselect\s+(top\s+(\d+)\s+)", RegexOptions.IgnoreCase)
