@@ -250,7 +250,49 @@ Partial Public Class IndicatorsScan
 
 #End Region
 
-    Private Sub getsx()
+    ''' <summary>
+    ''' Stores ListBox1's company in tascan with the last bar's indicator values: StockChartX1 (to
+    ''' the latest scan date) gives the first MACD and stochastic set, StockChartX2 (to the date
+    ''' before) the second.
+    ''' </summary>
+    Private Sub getsxval()
+
+        Dim macdhbr, macdbr, macdsignalbr, stochseldi, stochsellk As Decimal
+        Dim macdhar, macdar, macdsignalar, stochadi, stochadk As Decimal
+        Dim sma, willr, rsi, mfi, cci, vos As Decimal
+
+        macdhbr = StockChartX2.GetValue("MACD Histogram", StockChartX2.RecordCount)
+        macdbr = StockChartX2.GetValue("MACD", StockChartX2.RecordCount)
+        macdsignalbr = StockChartX2.GetValue("MACD Signal", StockChartX2.RecordCount)
+        stochseldi = StockChartX2.GetValue("Stochastic Oscillator", StockChartX2.RecordCount)
+        stochsellk = StockChartX2.GetValue("Stochastic Oscillator %K", StockChartX2.RecordCount)
+
+        macdhar = StockChartX1.GetValue("MACD Histogram", StockChartX1.RecordCount)
+        macdar = StockChartX1.GetValue("MACD", StockChartX1.RecordCount)
+        macdsignalar = StockChartX1.GetValue("MACD Signal", StockChartX1.RecordCount)
+        stochadi = StockChartX1.GetValue("Stochastic Oscillator", StockChartX1.RecordCount)
+        stochadk = StockChartX1.GetValue("Stochastic Oscillator %K", StockChartX1.RecordCount)
+
+        sma = StockChartX1.GetValue("Simple Moving Average", StockChartX1.RecordCount)
+        willr = StockChartX1.GetValue("Williams%R", StockChartX1.RecordCount)
+        rsi = StockChartX1.GetValue("Relative Strength Index", StockChartX1.RecordCount)
+        mfi = StockChartX1.GetValue("Money Flow Index", StockChartX1.RecordCount)
+        cci = StockChartX1.GetValue("Commodity Channel Index", StockChartX1.RecordCount)
+        vos = StockChartX1.GetValue("Volume Oscillator", StockChartX1.RecordCount)
+
+        Dim sqlconnection As OleDbConnection = GetEodConnection()
+        Try
+            ' VALUES is positional and follows tascan's column order.
+            Dim cmd As New OleDbCommand("INSERT INTO tascan VALUES(?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?, ?)", sqlconnection)
+            cmd.Parameters.AddWithValue("@code", ListBox1.Text)
+            For Each v As Decimal In New Decimal() {sma, rsi, willr, cci, mfi, vos, macdar, macdsignalar, macdhar, macdbr, macdsignalbr, macdhbr, stochadi, stochadk, stochseldi, stochsellk}
+                cmd.Parameters.AddWithValue("@v", Math.Round(v, 2))
+            Next
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+        sqlconnection.Close()
 
     End Sub
 
