@@ -339,7 +339,7 @@ L1:     FormatList()
     ''' Reloads every detail view for the selected company. It stops when nothing is selected, since
     ''' SelectedItems(0) would throw.
     ''' </summary>
-    Private Sub lvcdata_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lvcdata_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvcdata.SelectedIndexChanged
         If lvcdata.SelectedItems.Count = 0 Then Exit Sub
         ' Single quotes in the name are doubled so the name stays inside the SQL string literal.
         Dim sqlstring1 As String = "Select * from financialreport where cname = '" + lvcdata.SelectedItems(0).SubItems(0).Text.Replace("'", "''") + "' order by yr desc"
@@ -366,7 +366,7 @@ L1:     FormatList()
     ''' Same steps as the selection handler, so changing the selection by keyboard also reloads the
     ''' views.
     ''' </summary>
-    Private Sub lvcdata_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lvcdata_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvcdata.KeyUp
         If lvcdata.SelectedItems.Count = 0 Then Exit Sub
         Dim sqlstring1 As String = "Select * from financialreport where cname = '" + lvcdata.SelectedItems(0).SubItems(0).Text.Replace("'", "''") + "' order by yr desc"
         Dim sqlstring2 As String = "Select * from quarterlyreport where cname = '" + lvcdata.SelectedItems(0).SubItems(0).Text.Replace("'", "''") + "' order by yr desc"
@@ -385,7 +385,7 @@ L1:     FormatList()
     ''' <summary>
     ''' Same steps as the selection handler.
     ''' </summary>
-    Private Sub lvcdata_KeyDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lvcdata_KeyDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvcdata.KeyDown
         If lvcdata.SelectedItems.Count = 0 Then Exit Sub
         Dim sqlstring1 As String = "Select * from financialreport where cname = '" + lvcdata.SelectedItems(0).SubItems(0).Text.Replace("'", "''") + "' order by yr desc"
         Dim sqlstring2 As String = "Select * from quarterlyreport where cname = '" + lvcdata.SelectedItems(0).SubItems(0).Text.Replace("'", "''") + "' order by yr desc"

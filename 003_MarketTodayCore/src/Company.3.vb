@@ -199,7 +199,7 @@ Partial Class Company
     ''' Saves the display choices. Each field's numeric CheckState value is written as quoted text:
     ''' 0 for unchecked, 1 for checked, 2 for indeterminate.
     ''' </summary>
-    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim cmd As OleDb.OleDbCommand
         Dim c As OleDb.OleDbConnection
         Dim drder As OleDb.OleDbDataReader

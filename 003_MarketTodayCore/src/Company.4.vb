@@ -11,8 +11,30 @@ Partial Public Class Company
         Dim ClosePrice As Double
         Dim Volume As Double
     End Structure
+    Private Function GetEodConnection() As OleDb.OleDbConnection
+        GetEodConnection = New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\eod.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+        GetEodConnection.Open()
+    End Function
+    Private Function GetArcDataConnection() As OleDb.OleDbConnection
+        GetArcDataConnection = New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\arcdata.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+        GetArcDataConnection.Open()
+    End Function
+    Private Function GetPfsDbConnection() As OleDb.OleDbConnection
+        GetPfsDbConnection = New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\pfsdb.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
+        GetPfsDbConnection.Open()
+    End Function
+    Private Sub Company_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim cn As OleDb.OleDbConnection = GetEodConnection()
+        Dim dr As OleDb.OleDbDataReader = New OleDb.OleDbCommand("SELECT bseg FROM sector ORDER BY bseg asc", cn).ExecuteReader
+        While dr.Read
+            ListBox2.Items.Add(dr("bseg"))
+        End While
+        cn.Close()
+        CallOptions()
+        Form_Resize()
+    End Sub
 
-    Private Sub lvcdata_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub lvcdata_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvcdata.ColumnClick
 
         Dim new_sorting_column As ColumnHeader = lvcdata.Columns(e.Column)
         Dim sort_order As SortOrder
@@ -131,7 +153,7 @@ Partial Public Class Company
     Private Sub spins_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
 
         ' Selecting a company switches to the second tab and unchecks the portfolio filter before
         ' refilling the table.
@@ -153,7 +175,7 @@ Partial Public Class Company
 
 
     End Sub
-    Private Sub chkscriptbox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkscriptbox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkscriptbox.CheckedChanged
         If Me.chkscriptbox.Checked = True Then
             ListBox1.BringToFront()
         Else
@@ -161,7 +183,7 @@ Partial Public Class Company
         End If
 
     End Sub
-    Private Sub pfshares_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pfshares_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pfshares.CheckedChanged
 
         ' The inner join to pfscripts in the second database keeps only companies listed as
         ' holdings.
@@ -169,10 +191,10 @@ Partial Public Class Company
         Call FillCdata(sSelectCos)
 
     End Sub
-    Private Sub StockChartX1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub StockChartX1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles StockChartX1.DoubleClickEvent
         StockChartX1.ZoomUserDefined()
     End Sub
-    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
         TabControl1.SelectedIndex = 0
         ListBox1.Items.Clear()
