@@ -11,7 +11,7 @@ Public Class CompanyTests
         TestDb.Exec("eod", "INSERT INTO financialreport (yr, cname, coeps) VALUES ('2022', 'ABBANK', 3), ('2023', 'ABBANK', 5)")
         TestDb.Exec("eod", "INSERT INTO quarterlyreport (yr, cname, q1eps, q2eps) VALUES ('2023', 'ABBANK', 1, 2), ('2022', 'ABBANK', 1, -1)")
         For d = 1 To 5
-            TestDb.Exec("arcdata", "INSERT INTO dse (code, dt, op, hp, lp, cp, vol) VALUES ('ABBANK', ?, 38, 41, 37, ?, 1000)", New Date(2024, 4, 28 + d - 1), 38 + d)
+            TestDb.Exec("arcdata", "INSERT INTO dse (code, dt, op, hp, lp, cp, vol) VALUES ('ABBANK', ?, 38, 41, 37, ?, 1000)", New Date(2024, 4, 25 + d), 38 + d)
         Next
         TestDb.Exec("pfsdb", "INSERT INTO pfscripts (scripts) VALUES ('CITYBANK')")
         TestDb.Exec("pfsdb", "INSERT INTO options VALUES (?, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)", #5/2/2024#)
