@@ -84,7 +84,7 @@ Public Class ChartwNews
             ' Apostrophes in the company name are doubled so a name like O'Brien cannot end the
             ' SQL literal early. Dates go into Access # delimiters in the current culture's short
             ' form.
-            Dim sqlstring As String = "Select * from news where code = '" + ListBox1.Text.Replace("'", "''") + "' and dt > #" + CStr(dt1) + "# and #" + CStr(dt2) + "# order by dt desc"
+            Dim sqlstring As String = "Select * from news where code = '" + ListBox1.Text.Replace("'", "''") + "' and dt > #" + CStr(dt1) + "# and dt <= #" + CStr(dt2) + "# order by dt desc"
             Call FillNews(sqlstring)
 
             ' All series are removed so that LoadChart can add series with the same names for the
