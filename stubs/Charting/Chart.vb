@@ -266,7 +266,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 Dim toY As Func(Of Double, Single) = Function(v) CSng(plot.Bottom - (v - yMin) / (yMax - yMin) * plot.Height)
                 ' Y axes: five grid lines with their values on the left (and right when AxisY2 is on).
                 For i As Integer = 0 To 4
-                    Dim v As Double = yMin + (yMax - yMin) * i / 4
+                    Dim v As Double = Math.Round(yMin + (yMax - yMin) * i / 4, 2)
                     Using grid As New Pen(area.AxisY.MajorGrid.LineColor)
                         g.DrawLine(grid, plot.Left, toY(v), plot.Right, toY(v))
                     End Using
