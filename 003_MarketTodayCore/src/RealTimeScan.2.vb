@@ -305,7 +305,7 @@ Partial Public Class RealTimeScan
             Exit Sub
         End If
 
-        LoadChart(symbolname:="" & oScan.Text & "") ' Load Chart
+        LoadChart(Symbol:="" & oScan.Text & "") ' Load Chart
 
         ' If this load fails, chart 1 keeps the data it just loaded, and getsxval is not called.
         If LoadData2(symbol:="" & oScan.Text & "") = False Then ' Load Data
@@ -313,7 +313,7 @@ Partial Public Class RealTimeScan
             Exit Sub
         End If
 
-        LoadChart2(symbolname:="" & oScan.Text & "") ' Load Chart
+        LoadChart2(Symbol:="" & oScan.Text & "") ' Load Chart
         getsxval()
     End Sub
 
@@ -331,7 +331,7 @@ Partial Public Class RealTimeScan
             Exit Sub
         End If
 
-        LoadChart3(symbolname:="" & Me.lvindscan.SelectedItems(0).Text & "")
+        LoadChart3(Symbol:="" & Me.lvindscan.SelectedItems(0).Text & "")
 
     End Sub
 
