@@ -153,7 +153,7 @@ Partial Public Class RealTimeScan
             Dim doccount1 As String
             iline = ">Last Update<"
             Dim webClient As New System.Net.WebClient
-            doccount1 = webClient.DownloadString("http://dsebd.org/print_Company.php?name=BEXIMCO" & oScan.Text & "")
+            doccount1 = webClient.DownloadString(My.Settings.ExchangeUrl & "print_Company.php?name=BEXIMCO" & oScan.Text & "")
 
 
             Dim pattern2 As String = "[\\\=;_&' %#^`| abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ/:\*\?""'<>|]"
@@ -208,7 +208,7 @@ Partial Public Class RealTimeScan
             Dim r22_2 As Regex = New Regex(pattern22_2)
 
             Dim webClient1 As New System.Net.WebClient
-            doccount = webClient1.DownloadString("http://quotes-server.example/update.htm")
+            doccount = webClient1.DownloadString(My.Settings.QuotesUrl & "update.htm")
             Dim eoddata2 As String
 
             ' The marker is 16 characters long, so the 13-character slice starts at IndexOf + 124.
@@ -225,7 +225,7 @@ Partial Public Class RealTimeScan
             Dim pattern3 As String = "[\\\=;_&' %#^`| abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ/:\*\?""'<>|]"
             Dim r23 As Regex = New Regex(pattern3)
 
-            Dim docCount3 As String = webClient3.DownloadString("http://quotes-server.example/scp.htm")
+            Dim docCount3 As String = webClient3.DownloadString(My.Settings.QuotesUrl & "scp.htm")
             Dim scp1_1 As String
             Dim scp2_1 As String
 

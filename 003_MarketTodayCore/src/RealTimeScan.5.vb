@@ -204,7 +204,7 @@ L0:
 
         Dim str1 As String
 
-        str1 = WC1.DownloadString("http://dsebd.org/print_Company.php?name=" & iload.Text & "")
+        str1 = WC1.DownloadString(My.Settings.ExchangeUrl & "print_Company.php?name=" & iload.Text & "")
 
 
         Dim pattern1 = "[\\\=;_&' %#^`| abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ/:\*\?""'<>|]"
