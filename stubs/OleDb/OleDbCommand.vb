@@ -67,7 +67,8 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Friend Const DateFormat As String = "yyyy-MM-dd HH:mm:ss"
-        Private Shared ReadOnly DateText As New Regex("^(\d{1,4}[-/]\d{1,2}[-/]\d{1,4}|\d{1,2}[- ][A-Za-z]{3}[- ]\d{2,4})( \d{1,2}:\d\d(:\d\d)?( ?[AaPp][Mm])?)?$")
+        ' Date text may end in spaces (Access takes RealTimeScan's "2024-03-15 " as that date).
+        Private Shared ReadOnly DateText As New Regex("^(\d{1,4}[-/]\d{1,2}[-/]\d{1,4}|\d{1,2}[- ][A-Za-z]{3}[- ]\d{2,4})( \d{1,2}:\d\d(:\d\d)?( ?[AaPp][Mm])?)?\s*$")
 
         ' A date (as DateTime, OleDbType.Date, or date text) goes to the store in the one date format.
         Friend Shared Function ToStore(v As Object, isDate As Boolean) As Object
