@@ -1,3 +1,3 @@
 -- pfmdb.mdb: the portfolio's trades and account summary (schema for the OleDb stand-in).
-CREATE TABLE portfolio (dt DATETIME, script TEXT, vol REAL, rate REAL, tcost REAL);
-CREATE TABLE pfinf (deposit REAL, withdraw REAL, netdeposit REAL, interest REAL, accruedcharges REAL, realized REAL, unrealized REAL, equity REAL, ppower REAL, currbalance REAL);
+CREATE TABLE portfolio (dt DATETIME, script TEXT, vol DOUBLE, rate DOUBLE, tcost DOUBLE);
+CREATE TABLE pfinf (deposit DOUBLE, withdraw DOUBLE, netdeposit DOUBLE, interest DOUBLE, accruedcharges DOUBLE, realized DOUBLE, unrealized DOUBLE, equity DOUBLE, ppower DOUBLE, currbalance DOUBLE);
