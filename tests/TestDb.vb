@@ -5,6 +5,8 @@ Public Module TestDb
 
     ' Deletes the named databases (eod, arcdata, pfsdb, ...) so that the next open creates them from their schema.
     Public Sub Reset(ParamArray names As String())
+        ' Connections a form left open close first (SQLite in WAL mode would remove the new file's -wal on a later close).
+        GC.Collect() : GC.WaitForPendingFinalizers()
         For Each name In names
             For Each f In IO.Directory.GetFiles(Application.StartupPath, name & ".mdb*")
                 IO.File.Delete(f)

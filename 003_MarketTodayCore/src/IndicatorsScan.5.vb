@@ -35,10 +35,10 @@ Partial Public Class IndicatorsScan
         Implements IComparer
 
         Private m_ColumnNumber As Integer
-        Private m_SortOrder As SortOrder
+        Private m_SortOrder As System.Windows.Forms.SortOrder
 
         Public Sub New(ByVal column_number As Integer, _
-            ByVal sort_order As SortOrder)
+            ByVal sort_order As System.Windows.Forms.SortOrder)
             m_ColumnNumber = column_number
             m_SortOrder = sort_order
         End Sub
@@ -69,7 +69,7 @@ Partial Public Class IndicatorsScan
                 string_y = item_y.SubItems(m_ColumnNumber).Text
             End If
 
-            If m_SortOrder = SortOrder.Ascending Then
+            If m_SortOrder = System.Windows.Forms.SortOrder.Ascending Then
                 ' Numeric order applies only when both values are numeric, so "9" sorts before
                 ' "10". If only one side is numeric, both fall through to date or text comparison.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
