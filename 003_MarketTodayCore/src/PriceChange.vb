@@ -71,7 +71,7 @@ Public Class PriceChange
         ' close on the earliest of those dates that has a dse row. With N from 1 to 7 this steps
         ' back one trading day at a time. For N = 3, with trades on all three days, it is the
         ' close three trading days back.
-        command = New OleDbCommand("SELECT top 1 cp(SELECT top 1 dt from dse where dt in (select top 1 dt from indexreport order by dt desc) and code = ? order by dt asc) as cps, (SELECT top 1 cp from dse where dt in (select " & _
+        command = New OleDbCommand("SELECT top 1 cp, (SELECT top 1 cp from dse where dt in (select top 1 dt from indexreport order by dt desc) and code = ? order by dt asc) as cps, (SELECT top 1 cp from dse where dt in (select " & _
                            "top 2 dt from indexreport order by dt desc) and code = ? order by dt asc) as dps, (SELECT top 1 cp from dse where dt in (select top 3 dt from indexreport order by dt desc) and code =" & _
                            " ? order by dt asc) as eps, (SELECT top 1 cp from dse where dt in (select top 4 dt from indexreport order by dt desc) and code = ? order by dt asc) " & _
                            "as fps, (SELECT top 1 cp from dse where dt in (select top 5 dt from indexreport order by dt desc) and code = ? order by dt asc) as gps, (SELECT top 1 cp from dse where dt in (select " & _
@@ -93,6 +93,7 @@ Public Class PriceChange
             lvi.SubItems.Add(dataReader.Item("fps").ToString)
             lvi.SubItems.Add(dataReader.Item("gps").ToString)
             lvi.SubItems.Add(dataReader.Item("hps").ToString)
+            lvi.SubItems.Add(dataReader.Item("ips").ToString)
 
             lvtrd.Items.Add(lvi)
         Loop
