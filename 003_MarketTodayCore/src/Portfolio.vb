@@ -79,8 +79,8 @@ Public Class Portfolio
         ' shows.
         While dr.Read
             ' A null field leaves the box empty rather than showing zero.
-            If dr("deposit") Is DBNull.Value Then deposit.Text = String.Empty Else deposit.Text = Format(dr("deposit"), 0.00)
-            If dr("withdraw") Is DBNull.Value Then withdraw.Text = String.Empty Else withdraw.Text = Format(dr("withdraw"), 0.00)
+            If dr("deposit") Is DBNull.Value Then deposit.Text = String.Empty Else deposit.Text = Format(dr("deposit"), "0.00")
+            If dr("withdraw") Is DBNull.Value Then withdraw.Text = String.Empty Else withdraw.Text = Format(dr("withdraw"), "0.00")
             If dr("netdeposit") Is DBNull.Value Then netdeposit.Text = String.Empty Else netdeposit.Text = dr("netdeposit")
             If dr("interest") Is DBNull.Value Then interest.Text = String.Empty Else interest.Text = dr("interest")
             If dr("accruedcharges") Is DBNull.Value Then accruedcharges.Text = String.Empty Else accruedcharges.Text = dr("accruedcharges")
