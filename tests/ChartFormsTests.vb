@@ -44,8 +44,8 @@ Public Class ChartFormsTests
     <Fact>
     Public Sub MultiscriptschartLoadsTheSavedSixReloadsAChoiceAndSavesIt()
         Companies("ACI", "GP", "BATBC", "BXPHARMA", "RENATA", "SQURPHARMA")
-        TestDb.Exec("pfsdb", "INSERT INTO options (dt) VALUES (?)", New Date(2026, 3, 2))
-        TestDb.Exec("pfsdb", "INSERT INTO multiscripts VALUES ('ACI', 'GP', 'BATBC', 'BXPHARMA', 'RENATA', 'SQURPHARMA')")
+        TestDb.Exec("pfsdb", "UPDATE options SET dt = ?", New Date(2026, 3, 2))
+        TestDb.Exec("pfsdb", "UPDATE multiscripts SET mscript1 = 'ACI', mscript2 = 'GP', mscript3 = 'BATBC', mscript4 = 'BXPHARMA', mscript5 = 'RENATA', mscript6 = 'SQURPHARMA'")
         Using f As New multiscriptschart()
             f.Show()
             Assert.Equal("SQURPHARMA", f.Listbox6.Text)
@@ -54,7 +54,10 @@ Public Class ChartFormsTests
             f.Listbox1.Text = "RENATA"
             Assert.Equal(505.0, f.StockChartX1.GetValue("RENATA.close", 3))
             f.btUpdate.PerformClick()
-            Assert.Equal("RENATA", TestDb.Exec("pfsdb", "SELECT mscript1 FROM multiscripts"))
+        End Using
+        Using f As New multiscriptschart()
+            f.Show()
+            Assert.Equal({"RENATA", "GP"}, {f.Listbox1.Text, f.Listbox2.Text})
         End Using
     End Sub
 

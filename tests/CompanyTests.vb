@@ -14,7 +14,7 @@ Public Class CompanyTests
             TestDb.Exec("arcdata", "INSERT INTO dse (code, dt, op, hp, lp, cp, vol) VALUES ('ABBANK', ?, 38, 41, 37, ?, 1000)", New Date(2024, 4, 25 + d), 38 + d)
         Next
         TestDb.Exec("pfsdb", "INSERT INTO pfscripts (scripts) VALUES ('CITYBANK')")
-        TestDb.Exec("pfsdb", "INSERT INTO options VALUES (?, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, 0)", #5/2/2024#)
+        TestDb.Exec("pfsdb", "UPDATE options SET dt = ?", #5/2/2024#)
         Dim f As New Company()
         f.Show()
         Return f
@@ -81,7 +81,6 @@ Public Class CompanyTests
             f.chkfv.Checked = True : f.chkq1eps.Checked = True
             f.btnUpdate.PerformClick()
         End Using
-        Assert.Equal(1L, CLng(TestDb.Exec("pfsdb", "SELECT fv FROM options")))
         Using f As New Company()
             f.Show()
             Assert.True(f.chkfv.Checked And f.chkq1eps.Checked And Not f.chkmp.Checked)

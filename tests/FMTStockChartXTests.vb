@@ -9,7 +9,7 @@ Public Class FMTStockChartXTests
         For d = 1 To 20   ' closes 101, 103, 102, 104, 106, 105, ...
             TestDb.Exec("arcdata", "INSERT INTO dse (code, dt, op, hp, lp, cp, vol) VALUES ('ACI', ?, 100, 120, 90, ?, 1000)", New Date(2026, 3, d), 100 + d + If(d Mod 3 = 2, 1, 0) - If(d Mod 3 = 0, 1, 0))
         Next
-        TestDb.Exec("pfsdb", "INSERT INTO options (dt) VALUES (?)", New Date(2026, 3, 2))
+        TestDb.Exec("pfsdb", "UPDATE options SET dt = ?", New Date(2026, 3, 2))
         Dim f As New FMTStockChartX()
         f.Show()
         Return f
@@ -46,11 +46,14 @@ Public Class FMTStockChartXTests
     End Sub
 
     <Fact>
-    Public Sub SetDateSavesThePickedDayInOptions()
+    Public Sub SetDateComesBackAtTheNextStart()
         Using f = Shown()
             f.DateTimePicker1.Value = New Date(2026, 3, 10, 14, 30, 0)
             f.btndtsave.PerformClick()
-            Assert.Equal(New Date(2026, 3, 10), TestDb.Exec("pfsdb", "SELECT dt FROM options"))
+        End Using
+        Using f As New FMTStockChartX()
+            f.Show()
+            Assert.Equal(New Date(2026, 3, 10), f.DateTimePicker1.Value)
         End Using
     End Sub
 

@@ -4,6 +4,7 @@ Public Class UpdateCompanyDataTests
     Private Shared Function Shown() As UpdateCompanyData
         TestDb.Reset("eod", "arcdata")
         TestDb.Exec("eod", "INSERT INTO company (cname, fname, secid, category, eps, q1eps, agm, icashdiv) VALUES ('BBB', 'Beta Fuel', 2, 'EQ', 1.25, 0.45, ?, '5%'), ('AAA', 'Alpha Bank', 1, 'EQ', 2.5, NULL, NULL, NULL), ('CCC', 'Gamma Fund', 1, 'MF', NULL, NULL, NULL, NULL)", #3/5/2013#)
+        TestDb.Exec("eod", "UPDATE company SET q1end = '31-Mar-24', hyend = '30-Jun-24', q3end = '30-Sep-24', yend = '31-Dec-24' WHERE cname = 'BBB'")
         Dim f As New UpdateCompanyData()
         f.Show()
         Return f
@@ -36,7 +37,11 @@ Public Class UpdateCompanyDataTests
             f.Show()
             f.ListBox1.SelectedIndex = 1
             Assert.Equal({"Beta Fuel Ltd", "10", "31.5", "1.1", "20-Apr-13", "", "40", "1.25"}, {f.fname.Text, f.fv.Text, f.nav.Text, f.lyeps.Text, f.agm.Text, f.icashdiv.Text, f.sppub.Text, f.eps.Text})
+            ' the period ends are text columns and keep the text as typed; agm is a date column
+            Assert.Equal({"31-Mar-24", "30-Jun-24", "30-Sep-24", "31-Dec-24"}, {f.q1end.Text, f.hyend.Text, f.q3end.Text, f.yend.Text})
         End Using
+        Assert.Equal("31-Mar-24", TestDb.Exec("eod", "SELECT q1end FROM company WHERE cname = 'BBB'"))
+        Assert.Equal(#4/20/2013#, TestDb.Exec("eod", "SELECT agm FROM company WHERE cname = 'BBB'"))
         Assert.Equal("Alpha Bank", TestDb.Exec("eod", "SELECT fname FROM company WHERE cname = 'AAA'"))
     End Sub
 

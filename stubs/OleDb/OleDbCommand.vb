@@ -56,9 +56,10 @@ Namespace Global.System.Data.OleDb
 
         Private Function Run(Of T)(work As Func(Of SqliteCommand, T)) As T
             Try
-                Dim c As New SqliteCommand(Translate(CommandText, Connection), Connection.Inner)
+                Dim dates As New List(Of Boolean)
+                Dim c As New SqliteCommand(Translate(CommandText, Connection, dates), Connection.Inner)
                 For i = 0 To Parameters.Count - 1
-                    c.Parameters.Add(New SqliteParameter("@p" & i, ToStore(Parameters(i).Value, Parameters(i).OleDbType = OleDbType.Date)))
+                    c.Parameters.Add(New SqliteParameter("@p" & i, ToStore(Parameters(i).Value, Parameters(i).OleDbType = OleDbType.Date OrElse (i < dates.Count AndAlso dates(i)))))
                 Next
                 Return work(c)
             Catch ex As SqliteException
@@ -67,34 +68,42 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Friend Const DateFormat As String = "yyyy-MM-dd HH:mm:ss"
-        ' Date text may end in spaces (Access takes RealTimeScan's "2024-03-15 " as that date).
-        Private Shared ReadOnly DateText As New Regex("^(\d{1,4}[-/]\d{1,2}[-/]\d{1,4}|\d{1,2}[- ][A-Za-z]{3}[- ]\d{2,4})( \d{1,2}:\d\d(:\d\d)?( ?[AaPp][Mm])?)?\s*$")
 
-        ' A date (as DateTime, OleDbType.Date, or date text) goes to the store in the one date format.
+        ' A date (a DateTime, or text bound for a DATETIME column) goes to the store in the one date
+        ' format; the text may end in spaces (Access takes RealTimeScan's "2024-03-15 " as that date).
         Friend Shared Function ToStore(v As Object, isDate As Boolean) As Object
             Dim d As Date
             If TypeOf v Is Date Then Return CDate(v).ToString(DateFormat, CultureInfo.InvariantCulture)
-            If TypeOf v Is String AndAlso (isDate OrElse DateText.IsMatch(CStr(v))) AndAlso
+            If isDate AndAlso TypeOf v Is String AndAlso
                Date.TryParse(CStr(v), CultureInfo.InvariantCulture, DateTimeStyles.None, d) Then Return d.ToString(DateFormat, CultureInfo.InvariantCulture)
             Return v
         End Function
 
-        ' Turns the Access SQL the forms issue into SQLite's.
-        Friend Shared Function Translate(sql As String, conn As OleDbConnection) As String
+        ' The column that a value at the end of this SQL is set to or compared with ("col = ",
+        ' "col BETWEEN x AND "), or takes in INSERT INTO t VALUES (...).
+        Private Shared Function TargetColumn(before As String, conn As OleDbConnection) As String
+            Dim ins = Regex.Match(before, "^\s*insert\s+into\s+(\w+)\s+values\s*\(([^)]*)$", RegexOptions.IgnoreCase)
+            If ins.Success Then Return conn.ColumnName(ins.Groups(1).Value, ins.Groups(2).Value.Split(","c).Length - 1)
+            Return Regex.Match(before, "(\w+)\s*(?:[=<>]+|\sbetween\s+(?:('[^']*'|[^\s']+)\s+and\s+)?)\s*$", RegexOptions.IgnoreCase).Groups(1).Value
+        End Function
+
+        ' Turns the Access SQL the forms issue into SQLite's; dates tells which '?' is bound for a DATETIME column.
+        Friend Shared Function Translate(sql As String, conn As OleDbConnection, dates As List(Of Boolean)) As String
             ' [MS Access;DATABASE=path;PWD=...].[table] -> an attached database's table
             sql = Regex.Replace(sql, "\[MS Access;DATABASE=([^;\]]+)[^\]]*\]\.", Function(m) conn.Attach(m.Groups(1).Value) & ".", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "\bdelete\s+\*\s+from\b", "DELETE FROM", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "\bdistinctrow\b", "", RegexOptions.IgnoreCase)
-            ' #date# literals (the code writes them US-style, month first) and quoted date text
+            ' #date# literals (the code writes them US-style, month first), then quoted text bound for a DATETIME column
             sql = Regex.Replace(sql, "#([^#]+)#", Function(m) "'" & CStr(ToStore(m.Groups(1).Value, True)) & "'")
-            sql = Regex.Replace(sql, "'([^']*)'", Function(m) "'" & CStr(ToStore(m.Groups(1).Value, False)) & "'")
             ' '?' placeholders bind by position; naming them lets BETWEEN below use one twice
             Dim n = 0
-            sql = Regex.Replace(sql, "'[^']*'|\?", Function(m)
-                                                        If m.Value <> "?" Then Return m.Value
-                                                        n += 1
-                                                        Return "@p" & (n - 1)
-                                                    End Function)
+            sql = Regex.Replace(sql, "'([^']*)'|\?", Function(m)
+                                                          Dim isDate = conn.IsDateColumn(TargetColumn(sql.Substring(0, m.Index), conn))
+                                                          If m.Value <> "?" Then Return "'" & CStr(ToStore(m.Groups(1).Value, isDate)) & "'"
+                                                          dates.Add(isDate)
+                                                          n += 1
+                                                          Return "@p" & (n - 1)
+                                                      End Function)
             sql = Regex.Replace(sql, "\bval\(([^()]*)\)", "CAST($1 AS REAL)", RegexOptions.IgnoreCase)
             ' Jet takes BETWEEN's bounds in either order
             sql = Regex.Replace(sql, "\bbetween\s+('[^']*'|@?[-\w.]+(?:\([^()]*\))?)\s+and\s+('[^']*'|@?[-\w.]+(?:\([^()]*\))?)",
@@ -151,15 +160,13 @@ Namespace Global.System.Data.OleDb
             r = inner
         End Sub
 
-        ' A value in the store's date format comes back to the code as a Date.
-        Friend Shared Function FromStore(v As Object) As Object
-            If TypeOf v Is String AndAlso StoredDate.IsMatch(CStr(v)) Then Return Date.ParseExact(CStr(v), OleDbCommand.DateFormat, CultureInfo.InvariantCulture)
-            Return v
-        End Function
-
+        ' A DATETIME column comes back as a Date by itself; an expression (max(dt)) has no declared
+        ' type, so its value in the store's date format is made a Date here; text columns keep their text.
         Public Overrides Function GetValue(i As Integer) As Object
             Try
-                Return FromStore(r.GetValue(i))
+                Dim v = r.GetValue(i)
+                If TypeOf v Is String AndAlso r.GetDataTypeName(i) = "" AndAlso StoredDate.IsMatch(CStr(v)) Then Return Date.ParseExact(CStr(v), OleDbCommand.DateFormat, CultureInfo.InvariantCulture)
+                Return v
             Catch ex As FormatException
                 Return r.GetString(i)  ' text in a date column that is no date
             End Try

@@ -27,6 +27,8 @@ Namespace Global.System.Data.OleDb
         Implements IDisposable
         Friend Inner As SqliteConnection
         Private ReadOnly attached As New Dictionary(Of String, String)
+        Private columns As Dictionary(Of String, List(Of String))  ' each table's column names, in order
+        Private dateColumns As HashSet(Of String)                   ' the names of the DATETIME columns
         Public Property ConnectionString As String
 
         Public Sub New()
@@ -78,9 +80,46 @@ Namespace Global.System.Data.OleDb
                 Dim name = "ext" & attached.Count
                 Run(Inner, "ATTACH DATABASE '" & path.Replace("'", "''") & "' AS " & name)
                 attached(path) = name
+                columns = Nothing
             End If
             Return attached(path)
         End Function
+
+        ' Whether a column is declared DATETIME in a table of this database or of one attached to it.
+        Friend Function IsDateColumn(name As String) As Boolean
+            If columns Is Nothing Then ReadColumns()
+            Return dateColumns.Contains(name)
+        End Function
+
+        ' The name of a table's column at a position (for INSERT INTO t VALUES).
+        Friend Function ColumnName(table As String, index As Integer) As String
+            If columns Is Nothing Then ReadColumns()
+            If Not columns.ContainsKey(table) OrElse index >= columns(table).Count Then Return ""
+            Return columns(table)(index)
+        End Function
+
+        Private Sub ReadColumns()
+            columns = New Dictionary(Of String, List(Of String))(StringComparer.OrdinalIgnoreCase)
+            dateColumns = New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            For Each db In {"main"}.Concat(attached.Values)
+                Dim tables As New List(Of String)
+                Using cmd As New SqliteCommand("SELECT name FROM " & db & ".sqlite_master WHERE type = 'table'", Inner), r = cmd.ExecuteReader()
+                    While r.Read()
+                        tables.Add(r.GetString(0))
+                    End While
+                End Using
+                For Each t In tables
+                    Dim names As New List(Of String)
+                    Using cmd As New SqliteCommand("PRAGMA " & db & ".table_info([" & t & "])", Inner), r = cmd.ExecuteReader()
+                        While r.Read()
+                            names.Add(r.GetString(1))
+                            If String.Equals(r.GetString(2), "DATETIME", StringComparison.OrdinalIgnoreCase) Then dateColumns.Add(r.GetString(1))
+                        End While
+                    End Using
+                    If Not columns.ContainsKey(t) Then columns(t) = names
+                Next
+            Next
+        End Sub
 
         Public Function CreateCommand() As OleDbCommand
             Return New OleDbCommand("", Me)
