@@ -75,6 +75,26 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub AnnualReportShowsThePictureOfTheCompanyPickedBeforeTheSector()
+        Using f = Shown()
+            Using bmp As New Drawing.Bitmap(2, 2), ms As New IO.MemoryStream()
+                bmp.SetPixel(0, 0, Drawing.Color.Red)
+                bmp.Save(ms, Drawing.Imaging.ImageFormat.Png)
+                TestDb.Exec("eod", "INSERT INTO annualreport (cname, cpic) VALUES ('ABBANK', ?), ('HCEM', ?)", ms.ToArray(), ms.ToArray())
+            End Using
+            f.ListBox2.SelectedIndex = 0
+            f.ListBox1.SelectedIndex = 0   ' ABBANK
+            f.ListBox2.SelectedIndex = 1
+            f.TabControl1.SelectedIndex = 3   ' Annual Report
+            Assert.Equal(Drawing.Color.Red.ToArgb(), CType(f.DBPix1.Image, Drawing.Bitmap).GetPixel(0, 0).ToArgb())
+            f.ListBox2.SelectedIndex = 0
+            f.ListBox1.SelectedIndex = 1   ' CITYBANK has none
+            f.ListBox2.SelectedIndex = 1
+            Assert.Null(f.DBPix1.Image)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SavedSettingsShowTheirColumnsNextTime()
         Using f = Shown()
             Assert.Equal(0, f.lvcdata.Columns.Count)

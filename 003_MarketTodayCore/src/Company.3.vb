@@ -257,7 +257,36 @@ Partial Class Company
     End Sub
 
     Public Function GetImageFromDB(ByRef imageName As String) As Bitmap
+        Dim cn As OleDb.OleDbConnection = GetEodConnection()
+        Dim command As OleDb.OleDbCommand = cn.CreateCommand()
+        command.CommandText = "SELECT cpic FROM annualreport where cname = ?"
+        ' OLE DB matches "?" placeholders by position, not by name.
+        command.Parameters.AddWithValue("?", imageName)
+        Dim dataread As OleDb.OleDbDataReader = command.ExecuteReader()
 
+        If dataread.Read Then
+            Try
+                Dim buffer() As Byte = CType(dataread(0), Byte())
+                Dim stream As New IO.MemoryStream(buffer)
+                Dim img As New Bitmap(stream)
+                stream.Close()
+
+                Return img
+
+            Catch ex As Exception
+
+                MessageBox.Show(ex.Message)
+                Return Nothing
+            End Try
+
+        Else
+            ' A company with no stored picture leaves the box empty.
+            dataread.Close()
+            cn.Close()
+            command.Dispose()
+            cn.Dispose()
+        End If
+        Return Nothing
     End Function
 
     ''' <summary>

@@ -197,6 +197,8 @@ Partial Public Class Company
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
         TabControl1.SelectedIndex = 0
+        ' The Annual Report picture is the company picked before the list is cleared for the sector.
+        Me.DBPix1.Image = GetImageFromDB(ListBox1.Text)
         ListBox1.Items.Clear()
         Dim cn As OleDb.OleDbConnection = GetEodConnection()
         Dim cmd As New OleDb.OleDbCommand("SELECT company.cname, Sector.bseg FROM (company INNER JOIN Sector ON Sector.Secid = company.secid) where sector.bseg= ? order by cname asc", cn)
@@ -219,7 +221,6 @@ Partial Public Class Company
         Call FillTextBox(sSelectCoFileName)
         Call FillQR(sSelectQFileName)
 
-        Me.DBPix1.Image = GetImageFromDB(ListBox1.Text)
         ' Existing series are cleared and removed before loading, so the new company's bars are
         ' not drawn over the previous chart.
         StockChartX1.ClearAllSeries()

@@ -12,5 +12,6 @@ CREATE TABLE financialreport (yr TEXT, cname TEXT, coeps DOUBLE, ieoeps DOUBLE, 
 CREATE TABLE quarterlyreport (yr TEXT, cname TEXT, q1eps DOUBLE, q2eps DOUBLE, q2epscum DOUBLE, q3eps DOUBLE, q3epscum DOUBLE, q4eps DOUBLE, q4epscum DOUBLE);
 CREATE TABLE tascan (code TEXT, sma DOUBLE, rsi DOUBLE, williamsr DOUBLE, cci DOUBLE, mfi DOUBLE, volosc DOUBLE, macd DOUBLE, macdsignal DOUBLE, macdhistogram DOUBLE,
   macdtwo DOUBLE, macdsignaltwo DOUBLE, macdhistogramtwo DOUBLE, stochD DOUBLE, stochK DOUBLE, stochD2 DOUBLE, stochK2 DOUBLE);
+CREATE TABLE annualreport (cname TEXT, cpic BLOB);
 CREATE TABLE activation (userid TEXT, activationkey TEXT);
 CREATE TABLE webaddress (download TEXT, s1eod TEXT, s1updatealert TEXT, s2eod TEXT, s2updatealert TEXT);
