@@ -46,6 +46,33 @@ Public Class FMTStockChartXTests
     End Sub
 
     <Fact>
+    Public Sub AddIndicatorWithNoneChosenLeavesTheChartAsItIs()
+        Using f = Shown()
+            f.ListBox.Text = "Pharma"
+            f.ListBox1.Text = "ACI"
+            Dim rsi = f.StockChartX1.GetIndicatorCountByType(STOCKCHARTXLib.Indicator.indRelativeStrengthIndex)
+            f.cboIndicators.SelectedIndex = -1
+            f.cmdIndicator.PerformClick()
+            Assert.True(f.Visible)
+            Assert.Equal(rsi, f.StockChartX1.GetIndicatorCountByType(STOCKCHARTXLib.Indicator.indRelativeStrengthIndex))
+            Assert.Equal(18, f.StockChartX1.RecordCount)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AddNewBarWithNoBarsLoadedDoesNothing()
+        Using f = Shown()
+            f.cmdAddNew.PerformClick()   ' no company picked yet
+            TestDb.Exec("eod", "INSERT INTO company (cname, secid) VALUES ('GP', 2)")
+            f.ListBox.Text = "Bank"
+            f.ListBox1.Text = "GP"        ' a company with no prices
+            f.cmdAddNew.PerformClick()
+            Assert.True(f.Visible)
+            Assert.Equal(0, f.StockChartX1.RecordCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SetDateComesBackAtTheNextStart()
         Using f = Shown()
             f.DateTimePicker1.Value = New Date(2026, 3, 10, 14, 30, 0)

@@ -52,8 +52,9 @@ Public Class TradeReviewTests
     Public Sub ATopListRowOpensTheSidebarWithTheCompanysFieldsAndChart()
         Using f = Shown()
             f.cmdval.PerformClick()
+            f.lvtrd.Items(0).Selected = True    ' BBB; then as with the down arrow: the row is left, the next one selected
+            f.lvtrd.Items(0).Selected = False
             f.lvtrd.Items(1).Selected = True
-            Click(f.lvtrd)
             Dim side = MarketTodayCore.My.MyProject.Forms.sidebar
             Assert.Equal("AAA Bank", side.fname.Text)
             Assert.Equal("5", side.pe.Text)

@@ -533,7 +533,8 @@ ErrHandler:
 
     Private Sub cmdIndicator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdIndicator.Click
         ' The chosen indicator goes into a new panel; like the custom indicators, a second one of a
-        ' type is numbered ("Relative Strength Index 2").
+        ' type is numbered ("Relative Strength Index 2"). With none chosen the button does nothing.
+        If cboIndicators.SelectedIndex < 0 Then Exit Sub
         Dim indicatorType As STOCKCHARTXLib.Indicator = indicatorIDs(cboIndicators.SelectedIndex)
         Dim sName As String = cboIndicators.Text
         Dim indicatorCount As Long = StockChartX1.GetIndicatorCountByType(indicatorType) + 1
@@ -544,7 +545,8 @@ ErrHandler:
 
     Private Sub cmdAddNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddNew.Click
         ' The new bar fills the free last slot of Data (see LoadData): the day after the last bar,
-        ' opening at the last close and closing at the price given.
+        ' opening at the last close and closing at the price given. With no bars loaded it does nothing.
+        If Data Is Nothing OrElse UBound(Data) < 1 Then Exit Sub
         Dim n As Integer = UBound(Data)
         Data(n).jDate = Data(n - 1).jDate + 1
         Data(n).OpenPrice = Data(n - 1).ClosePrice

@@ -286,7 +286,8 @@ Partial Public Class TradeReview
         FormatListTop()
     End Sub
 
-    Private Sub lvtrd_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvtrd.Click
+    Private Sub lvtrd_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvtrd.SelectedIndexChanged
+        If lvtrd.SelectedItems.Count = 0 Then Exit Sub
         sidebar.Close()
         ' company is read from eod.mdb through Jet's external-database syntax, so the join can run
         ' on a connection whose own database holds Dse. There is no date filter, so every Dse row
