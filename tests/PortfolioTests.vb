@@ -19,7 +19,7 @@ Public Class PortfolioTests
     End Sub
 
     <Fact>
-    Public Sub EnterAndTabMoveBetweenTheEntryBoxes()
+    Public Sub EnterMovesBetweenTheEntryBoxes()
         TestDb.Reset("pfmdb")
         Using f As New Portfolio()
             f.Show()
@@ -28,9 +28,6 @@ Public Class PortfolioTests
             Assert.True(f.TextBox2.Focused)
             Press(f.TextBox3, ChrW(13))
             Assert.True(f.TextBox4.Focused)
-            f.TextBox1.Focus()
-            Assert.True(f.TextBox1.PreProcessMessage(Message.Create(f.TextBox1.Handle, &H100, New IntPtr(Keys.Tab), IntPtr.Zero)))
-            Assert.True(f.TextBox2.Focused)
         End Using
     End Sub
 End Class

@@ -32,12 +32,26 @@ Public Class RealTimeScanTests
     End Function
 
     <Fact>
-    Public Sub LoadReadsBothDatesAndTheLicenceServerRefuses()
+    Public Sub LoadReadsBothDates()
         Using f = Shown()
             Assert.Equal(#3/15/2024#, f.EqDt.Value)
             Assert.Equal(#3/14/2024#, f.iEodDt.Value)
             Assert.Equal(#3/14/2024#, f.ScanDseDt.Value.Date)
-            Assert.NotEqual(Val(f.verify1.Text), Val(f.scp1.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadDataAndScanAreRefusedByTheLicenceCheckAndWriteNothing()
+        Using f = Shown()
+            Scanned("GP", 1, 1, 1, 1, 50, -50)
+            Assert.Equal({"GP", "SQPH"}, f.iload.Items.Cast(Of String))
+            Dim said = DataUpdateTests.Messages(Sub()
+                                                    f.btnXml.PerformClick()
+                                                    f.Button1.PerformClick()
+                                                End Sub)
+            Assert.Equal({"Unauthorized", "Unauthorized"}, said)
+            Assert.Equal(61L, CLng(TestDb.Exec("arcdata", "SELECT count(*) FROM scandse")))
+            Assert.Equal(1L, CLng(TestDb.Exec("eod", "SELECT count(*) FROM tascan")))
         End Using
     End Sub
 
