@@ -54,6 +54,7 @@ Public Class ChartFormsTests
             f.Listbox1.Text = "RENATA"
             Assert.Equal(505.0, f.StockChartX1.GetValue("RENATA.close", 3))
             f.btUpdate.PerformClick()
+            Assert.Equal("RENATA", TestDb.Exec("pfsdb", "SELECT mscript1 FROM multiscripts"))
         End Using
         Using f As New multiscriptschart()
             f.Show()

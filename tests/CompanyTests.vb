@@ -101,6 +101,7 @@ Public Class CompanyTests
             f.chkfv.Checked = True : f.chkq1eps.Checked = True
             f.btnUpdate.PerformClick()
         End Using
+        Assert.Equal(1L, CLng(TestDb.Exec("pfsdb", "SELECT fv FROM options")))
         Using f As New Company()
             f.Show()
             Assert.True(f.chkfv.Checked And f.chkq1eps.Checked And Not f.chkmp.Checked)

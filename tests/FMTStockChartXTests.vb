@@ -77,6 +77,7 @@ Public Class FMTStockChartXTests
         Using f = Shown()
             f.DateTimePicker1.Value = New Date(2026, 3, 10, 14, 30, 0)
             f.btndtsave.PerformClick()
+            Assert.Equal(New Date(2026, 3, 10), TestDb.Exec("pfsdb", "SELECT dt FROM options"))
         End Using
         Using f As New FMTStockChartX()
             f.Show()
