@@ -291,8 +291,9 @@ Partial Public Class Company
                 End If
                 lvcdata.Items.Add(lvitem)
             End While
-            ' Reader and connection are closed only after a complete read. An exception inside the
-            ' loop jumps to L1, which keeps the rows already added and still calls FormatList.
+            ' Reader and connection are closed here after a complete read. An exception inside the
+            ' loop jumps to L1, which keeps the rows already added, closes the reader and
+            ' connection, and still calls FormatList.
             oledbread.Close()
             oledbconn.Close()
             oledbconn.Dispose()
@@ -303,7 +304,10 @@ Partial Public Class Company
             GoTo L1
         End Try
         Exit Sub
-L1:     FormatList()
+L1:     oledbread.Close()
+        oledbconn.Close()
+        oledbconn.Dispose()
+        FormatList()
     End Sub
     Private Sub Form_Resize()
         ' The tab control fills the space right of ListBox2 and below Panel1.
@@ -432,6 +436,8 @@ L1:     FormatList()
         oledbconn.Close()
         Return True
 L:
+        oledbread.Close()
+        oledbconn.Close()
         Return False
     End Function
     ''' <summary>
@@ -459,6 +465,8 @@ L:
         oledbconn.Close()
         Return True
 L:
+        oledbread.Close()
+        oledbconn.Close()
         Return False
     End Function
     ''' <summary>
@@ -486,6 +494,8 @@ L:
         oledbconn.Close()
         Return True
 L:
+        oledbread.Close()
+        oledbconn.Close()
         Return False
     End Function
     ''' <summary>
