@@ -34,9 +34,14 @@ Partial Class Company
         Dim cmd As New OleDb.OleDbCommand
         cmd.Connection = c
         cmd.CommandText = sqlstring
-        ' ExecuteReader is outside the Try, so a failing query reaches the caller instead of the
-        ' empty catches below.
-        drder = cmd.ExecuteReader
+        ' ExecuteReader is outside the main Try, so a failing query reaches the caller instead of
+        ' the empty catches below.
+        Try
+            drder = cmd.ExecuteReader
+        Catch
+            c.Dispose()
+            Throw
+        End Try
 
         Try
             While drder.Read()
@@ -88,6 +93,9 @@ Partial Class Company
 
         Catch ex As Exception
 
+        Finally
+            drder.Close()
+            c.Dispose()
         End Try
 
     End Sub
@@ -119,7 +127,12 @@ Partial Class Company
         cmd.CommandText = sqlstring
         ' As in FillFP, the connection must already be open, and a failing query escapes this
         ' method.
-        drder = cmd.ExecuteReader
+        Try
+            drder = cmd.ExecuteReader
+        Catch
+            c.Dispose()
+            Throw
+        End Try
         Try
             While drder.Read()
                 Dim itemx As New ListViewItem(drder.Item("yr").ToString)
@@ -140,10 +153,10 @@ Partial Class Company
 
             For x As Integer = 0 To lvqr.Items.Count - 1
                 lvqr.Items(x).UseItemStyleForSubItems = False
-                ' The test reads sub-item 3, which is Q2EPS. A blank cell from a null value cannot
-                ' be converted by CDbl, and the exception then ends colouring for that row and all
-                ' later rows.
-                If (CDbl(lvqr.Items(x).SubItems(3).Text) > 0) Then
+                ' The test reads sub-item 3, which is Q2EPS. A blank cell from a null value does
+                ' not parse as a number, so that row is left uncoloured.
+                Dim q2 As Double
+                If (Double.TryParse(lvqr.Items(x).SubItems(3).Text, q2) AndAlso q2 > 0) Then
                     lvqr.Items(x).SubItems(0).ForeColor = Color.Blue
                     ' Only the single-quarter EPS cells are highlighted. The cumulative columns at
                     ' 4, 6 and 8 keep their default look.
@@ -158,6 +171,9 @@ Partial Class Company
 
         Catch ex As Exception
 
+        Finally
+            drder.Close()
+            c.Dispose()
         End Try
 
     End Sub
@@ -210,7 +226,12 @@ Partial Class Company
             cmd = New OleDb.OleDbCommand("Update options set fv= '" & chkfv.CheckState & "', mp= '" & chkmp.CheckState & "', q1eps= '" & chkq1eps.CheckState & "', hyeps= '" & chkhyeps.CheckState & "', q3eps= '" & chkq3eps.CheckState & "', yeps= '" & chkyeps.CheckState & "', ape= '" & chkape.CheckState & "', pe= '" & chkpe.CheckState & "', nav= '" & chknav.CheckState & "', nocf= '" & chknocf.CheckState & "', securities= '" & chksecurities.CheckState & "', sppub= '" & chksppub.CheckState & "', spdir= '" & chkspdir.CheckState & "', spins= '" & chkspins.CheckState & "', auc= '" & chkauc.CheckState & "', puc= '" & chkpuc.CheckState & "', scriptbox= '" & chkscriptbox.CheckState & "'", c)
             drder = cmd.ExecuteReader
         Catch oleex As OleDb.OleDbException
+            MessageBox.Show("The options could not be saved." & vbCrLf & oleex.Message)
         Catch ex As Exception
+            MessageBox.Show("The options could not be saved." & vbCrLf & ex.Message)
+        Finally
+            If drder IsNot Nothing Then drder.Close()
+            If c IsNot Nothing Then c.Dispose()
         End Try
     End Sub
 
@@ -253,6 +274,9 @@ Partial Class Company
             c.Dispose()
         Catch oleex As OleDb.OleDbException
         Catch ex As Exception
+        Finally
+            drder.Close()
+            c.Dispose()
         End Try
     End Sub
 
@@ -268,7 +292,9 @@ Partial Class Company
             Try
                 Dim buffer() As Byte = CType(dataread(0), Byte())
                 Dim stream As New IO.MemoryStream(buffer)
-                Dim img As New Bitmap(stream)
+                Dim src As New Bitmap(stream)
+                Dim img As New Bitmap(src)
+                src.Dispose()
                 stream.Close()
 
                 Return img
@@ -277,6 +303,11 @@ Partial Class Company
 
                 MessageBox.Show(ex.Message)
                 Return Nothing
+            Finally
+                dataread.Close()
+                cn.Close()
+                command.Dispose()
+                cn.Dispose()
             End Try
 
         Else
@@ -572,6 +603,9 @@ Partial Class Company
         Catch oleex As OleDb.OleDbException
         Catch ex As Exception
 
+        Finally
+            drder.Close()
+            c.Dispose()
         End Try
     End Sub
 
