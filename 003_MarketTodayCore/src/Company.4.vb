@@ -126,7 +126,7 @@ Partial Public Class Company
                 ' would put "12.5" first. If only one side is numeric, both fall through to the
                 ' date test or to a text comparison.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_x).CompareTo(Val(string_y))
+                    Return CDbl(string_x).CompareTo(CDbl(string_y))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Dim date_x As Date = DateTime.Parse(string_x)
                     Dim date_y As Date = DateTime.Parse(string_y)
@@ -139,7 +139,7 @@ Partial Public Class Company
                 ' Descending order swaps the operands rather than negating the result, and does so
                 ' in every branch.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_y).CompareTo(Val(string_x))
+                    Return CDbl(string_y).CompareTo(CDbl(string_x))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Dim date_x As Date = DateTime.Parse(string_y)
                     Dim date_y As Date = DateTime.Parse(string_x)
@@ -188,7 +188,9 @@ Partial Public Class Company
         ' The inner join to pfscripts in the second database keeps only companies listed as
         ' holdings.
         Dim sSelectCos = "Select company.*, dse.cp, Sector.bseg, pfscripts.scripts, dse.cp/company.aeps as ape, dse.cp/company.eps as pe, (company.securities*(company.sppub/100))/10000000 as spub FROM ((Company INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid) inner join ([MS Access;DATABASE=" & Application.StartupPath & "\pfsdb.mdb;PWD=YOUR_DB_PASSWORD].[pfscripts]) on company.cname = pfscripts.scripts where dt=(select max(dt) from dse) order by company.fv, dse.cp/company.aeps  asc"
-        Call FillCdata(sSelectCos)
+        If Me.pfshares.Checked Then
+            Call FillCdata(sSelectCos)
+        End If
 
     End Sub
     Private Sub StockChartX1_DoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles StockChartX1.DoubleClickEvent
@@ -213,8 +215,8 @@ Partial Public Class Company
         ' Publicly held shares: securities × sppub% ÷ 10,000,000. For example, 50,000,000
         ' securities at 30% gives 1.5.
         Dim sSelectCos = "Select company.*, dse.cp, Sector.bseg, dse.cp/company.aeps as ape, dse.cp/company.eps as pe, (company.securities*(company.sppub/100))/10000000 as spub FROM (Company INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where sector.bseg =  '" & Replace(ListBox2.Text(), "'", "''") & "' and dt=(select max(dt) from dse) order by company.fv, dse.cp/company.aeps  asc"
-        Dim sSelectFileName = "Select * from financialreport where cname =  '" & Replace(ListBox2.Text(), "'", "''") & "' order by cname asc"
-        Dim sSelectQFileName = "Select * from quarterlyreport where cname =  '" & Replace(ListBox2.Text(), "'", "''") & "' order by yr desc"
+        Dim sSelectFileName = "Select * from financialreport where cname in (select company.cname from company inner join sector on company.secid = sector.secid where sector.bseg = '" & Replace(ListBox2.Text(), "'", "''") & "') order by cname asc"
+        Dim sSelectQFileName = "Select * from quarterlyreport where cname in (select company.cname from company inner join sector on company.secid = sector.secid where sector.bseg = '" & Replace(ListBox2.Text(), "'", "''") & "') order by yr desc"
         Dim sSelectCoFileName = "Select company.*, dse.cp/company.aeps as ape, dse.cp/company.eps as pe, dse.cp as mp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=YOUR_DB_PASSWORD].[company]) INNER JOIN Dse ON Dse.code = Company.cname) where cname =  '" & Replace(ListBox2.Text(), "'", "''") & "' "
         Call FillCdata(sSelectCos)
         Call FillFP(sSelectFileName)
