@@ -53,7 +53,7 @@ Public Class CompanyNews
         Form_Resize()
         ' SelectedIndex is still -1 here, so this selects item 0. That raises
         ' SelectedIndexChanged, which loads the first company's news.
-        ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
         ListBox1.Select()
 
     End Sub
@@ -131,7 +131,9 @@ Public Class CompanyNews
             tithi.Dispose()
 
         Catch ex As OleDbException
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -213,7 +215,9 @@ Public Class CompanyNews
             End If
 
         Catch ex As OleDbException
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
     Private Sub lvnews_Click(ByVal sender As Object, ByVal e As EventArgs) Handles lvnews.Click
