@@ -97,6 +97,8 @@ Public Class DataUpdate
                 While cust.Read
                     WebBrowser1.Navigate(cust("s1eod"))
                 End While
+                cust.Close()
+                contp.Close()
 
             Catch ex As Exception
                 cust.Close()
@@ -153,6 +155,8 @@ Public Class DataUpdate
             While cust.Read
                 WebBrowser1.Navigate(cust("download"))
             End While
+            cust.Close()
+            contp.Close()
 
         Catch ex As Exception
             cust.Close()
@@ -239,14 +243,18 @@ Public Class DataUpdate
         ' Feb, the gap cannot be bridged, so the user is asked for complete data. If it ends on 15
         ' Mar, there is nothing to copy.
         If DateTimePicker1.Value < DateTimePicker2.Value Then
+            custreader4.Close()
+            arccon.Close()
             MsgBox("Your Database is out of date. Please Download Complete data", MsgBoxStyle.Information, "Market Today 7.0")
         Else
             If DateTimePicker1.Value = DateTimePicker3.Value Then
+                custreader4.Close()
+                arccon.Close()
                 MsgBox("Market Today is already Up to Date. No need to update data", MsgBoxStyle.Information, "Market Today 7.0")
             Else
-                ' Copying runs only when the archive's last date is strictly later than the first
+                ' Copying runs only when the archive's last date is not earlier than the first
                 ' date in eod.mdb.
-                If DateTimePicker1.Value > DateTimePicker2.Value Then
+                If DateTimePicker1.Value >= DateTimePicker2.Value Then
 
                     Dim arcupdate = GetArcDataConnection()
 
@@ -321,6 +329,8 @@ Public Class DataUpdate
             While cust.Read
                 WebBrowser1.Navigate(cust("s1updatealert"))
             End While
+            cust.Close()
+            contp.Close()
 
         Catch ex As Exception
             cust.Close()
@@ -421,7 +431,7 @@ Public Class DataUpdate
 
 
         Try
-
+            arcupdate.Close()
         Catch exp As Exception
             arcupdate.Close()
         End Try
