@@ -47,9 +47,8 @@ Public Class DgenScripts
 
         connection.Close()
         ' SelectedIndex is -1 when nothing is selected, so this picks index 0. That raises
-        ' SelectedIndexChanged, which draws the charts. An empty list makes index 0 out of range
-        ' and throws.
-        Me.Listbox1.SelectedIndex = Me.Listbox1.SelectedIndex + 1
+        ' SelectedIndexChanged, which draws the charts. An empty list is left without a selection.
+        If Me.Listbox1.Items.Count > 0 Then Me.Listbox1.SelectedIndex = Me.Listbox1.SelectedIndex + 1
         Me.Listbox1.Select()
     End Sub
 
@@ -62,10 +61,10 @@ Public Class DgenScripts
         ' Doubling each single quote keeps a quote inside a company name from ending the SQL
         ' literal early. BETWEEN includes both ends, so rows on the start and end dates are
         ' charted.
-        Dim sqlstring As String = "Select * from dse where code = '" & Listbox1.Text.Replace("'", "''") & "' and dt between #" & date1 & "# and #" & date2 & "# order by dt asc"
+        Dim sqlstring As String = "Select * from dse where code = '" & Listbox1.Text.Replace("'", "''") & "' and dt between #" & date1.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & date2.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# order by dt asc"
         ' The index query uses the same dates as the share query, so both charts span the same
         ' range.
-        Dim sql2 As String = "Select * from indexreport where dt between #" & date1 & "# and #" & date2 & "# order by dt asc"
+        Dim sql2 As String = "Select * from indexreport where dt between #" & date1.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & date2.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# order by dt asc"
         FillChartScript(sqlstring)
         FillChartIndex(sql2)
         ' Layout is applied after every redraw, not from a Resize event.
@@ -89,50 +88,51 @@ Public Class DgenScripts
         command1.CommandText = sqlstring
         myReader = command1.ExecuteReader
         Try
-            Do While myReader.Read()
-                ' DataBind reads the reader through to its end, so this body runs at most once.
-                ' With no matching rows, the chart keeps whatever points it showed before.
-                Chart1.DataSource = myReader
-                Chart1.Series("Series1").ChartType = DataVisualization.Charting.SeriesChartType.Line
-                Chart1.Series("Series1").XValueMember = "dt"
-                Chart1.Series("Series1").XValueType = DataVisualization.Charting.ChartValueType.Date
-                Chart1.ChartAreas(0).AxisX.LabelStyle.Format = "dd-MMM-yy"
-                Chart1.Series("Series1").YValueMembers = "cp"
-                ' Together, the cursor selection and the zoomable scale view let the user drag
-                ' across the X axis to zoom into a date span.
-                Chart1.ChartAreas(0).CursorX.IsUserEnabled = True
-                Chart1.ChartAreas(0).CursorX.IsUserSelectionEnabled = True
-                Chart1.ChartAreas(0).AxisX.ScaleView.Zoomable = True
-                Chart1.ChartAreas(0).AxisX.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart1.ChartAreas(0).AxisX.LabelStyle.Angle = -90
-                Chart1.ChartAreas(0).AxisX.LabelStyle.Font = New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Bold)
-                Chart1.Series("Series1").LabelBorderDashStyle = DataVisualization.Charting.ChartDashStyle.DashDotDot
-                Chart1.Series("Series1").BorderColor = Color.Brown
-                Chart1.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
-                Chart1.Series("Series1").MarkerColor = Color.Maroon
-                Chart1.ChartAreas(0).AxisY.LabelStyle.Format = "0"
-                Chart1.ChartAreas(0).AxisY2.LabelStyle.Format = "0"
-                Chart1.Series("Series1").MarkerSize = 3
-                Chart1.Series("Series1").BorderWidth = 2
+            ' DataBind reads the reader from its first row through to its end.
+            ' With no matching rows, the chart is cleared.
+            Chart1.DataSource = myReader
+            Chart1.Series("Series1").ChartType = DataVisualization.Charting.SeriesChartType.Line
+            Chart1.Series("Series1").XValueMember = "dt"
+            Chart1.Series("Series1").XValueType = DataVisualization.Charting.ChartValueType.Date
+            Chart1.ChartAreas(0).AxisX.LabelStyle.Format = "dd-MMM-yy"
+            Chart1.Series("Series1").YValueMembers = "cp"
+            ' Together, the cursor selection and the zoomable scale view let the user drag
+            ' across the X axis to zoom into a date span.
+            Chart1.ChartAreas(0).CursorX.IsUserEnabled = True
+            Chart1.ChartAreas(0).CursorX.IsUserSelectionEnabled = True
+            Chart1.ChartAreas(0).AxisX.ScaleView.Zoomable = True
+            Chart1.ChartAreas(0).AxisX.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart1.ChartAreas(0).AxisX.LabelStyle.Angle = -90
+            Chart1.ChartAreas(0).AxisX.LabelStyle.Font = New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Bold)
+            Chart1.Series("Series1").LabelBorderDashStyle = DataVisualization.Charting.ChartDashStyle.DashDotDot
+            Chart1.Series("Series1").BorderColor = Color.Brown
+            Chart1.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
+            Chart1.Series("Series1").MarkerColor = Color.Maroon
+            Chart1.ChartAreas(0).AxisY.LabelStyle.Format = "0"
+            Chart1.ChartAreas(0).AxisY2.LabelStyle.Format = "0"
+            Chart1.Series("Series1").MarkerSize = 3
+            Chart1.Series("Series1").BorderWidth = 2
 
-                Chart1.ChartAreas(0).AxisX.LineColor = Color.Black
+            Chart1.ChartAreas(0).AxisX.LineColor = Color.Black
 
-                Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Gainsboro
-                Chart1.ChartAreas(0).AxisY.LineColor = Color.Black
-                Chart1.ChartAreas(0).AxisY2.LineColor = Color.Black
-                Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.LightSlateGray
-                Chart1.ChartAreas(0).AxisY2.MajorGrid.LineColor = Color.LightSlateGray
+            Chart1.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Gainsboro
+            Chart1.ChartAreas(0).AxisY.LineColor = Color.Black
+            Chart1.ChartAreas(0).AxisY2.LineColor = Color.Black
+            Chart1.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.LightSlateGray
+            Chart1.ChartAreas(0).AxisY2.MajorGrid.LineColor = Color.LightSlateGray
 
-                Chart1.ChartAreas(0).AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart1.ChartAreas(0).AxisY2.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart1.AlignDataPointsByAxisLabel()
-                Chart1.DataBind()
-            Loop
+            Chart1.ChartAreas(0).AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart1.ChartAreas(0).AxisY2.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart1.AlignDataPointsByAxisLabel()
+            Chart1.DataBind()
+        Catch ex As OleDb.OleDbException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
             myReader.Close()
             thisConnection.Close()
             thisConnection.Dispose()
-        Catch ex As OleDb.OleDbException
-        Catch ex As Exception
         End Try
     End Sub
     ''' <summary>
@@ -149,50 +149,51 @@ Public Class DgenScripts
         command1.CommandText = sqlstring
         myReader = command1.ExecuteReader
         Try
-            Do While myReader.Read()
-                Chart2.DataSource = myReader
-                Chart2.Series("Series1").ChartType = DataVisualization.Charting.SeriesChartType.Line
-                Chart2.Series("Series1").MarkerColor = Color.Maroon
-                Chart2.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
-                Chart2.Series("Series1").XValueMember = "dt"
-                Chart2.Series("Series1").XValueType = DataVisualization.Charting.ChartValueType.Date
-                Chart2.ChartAreas(0).AxisX.LabelStyle.Format = "dd-MMM-yy"
+            Chart2.DataSource = myReader
+            Chart2.Series("Series1").ChartType = DataVisualization.Charting.SeriesChartType.Line
+            Chart2.Series("Series1").MarkerColor = Color.Maroon
+            Chart2.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
+            Chart2.Series("Series1").XValueMember = "dt"
+            Chart2.Series("Series1").XValueType = DataVisualization.Charting.ChartValueType.Date
+            Chart2.ChartAreas(0).AxisX.LabelStyle.Format = "dd-MMM-yy"
 
-                Chart2.Series("Series1").YValueMembers = "gencindex"
-                Chart2.ChartAreas(0).CursorX.IsUserEnabled = True
-                Chart2.ChartAreas(0).CursorX.IsUserSelectionEnabled = True
-                Chart2.ChartAreas(0).AxisX.ScaleView.Zoomable = True
-                Chart2.ChartAreas(0).AxisX.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart2.ChartAreas(0).AxisX.LabelStyle.Angle = -90
-                Chart2.ChartAreas(0).AxisX.LabelStyle.Font = New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Bold)
-                Chart2.Series("Series1").LabelBorderDashStyle = DataVisualization.Charting.ChartDashStyle.DashDotDot
+            Chart2.Series("Series1").YValueMembers = "gencindex"
+            Chart2.ChartAreas(0).CursorX.IsUserEnabled = True
+            Chart2.ChartAreas(0).CursorX.IsUserSelectionEnabled = True
+            Chart2.ChartAreas(0).AxisX.ScaleView.Zoomable = True
+            Chart2.ChartAreas(0).AxisX.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart2.ChartAreas(0).AxisX.LabelStyle.Angle = -90
+            Chart2.ChartAreas(0).AxisX.LabelStyle.Font = New System.Drawing.Font("Arial", 8, System.Drawing.FontStyle.Bold)
+            Chart2.Series("Series1").LabelBorderDashStyle = DataVisualization.Charting.ChartDashStyle.DashDotDot
 
-                Chart2.Series("Series1").BorderColor = Color.Brown
-                Chart2.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
-                Chart2.Series("Series1").MarkerColor = Color.Maroon
-                Chart2.ChartAreas(0).AxisY.LabelStyle.Format = "0"
-                Chart2.ChartAreas(0).AxisY2.LabelStyle.Format = "0"
-                Chart2.Series("Series1").MarkerSize = 3
-                Chart2.Series("Series1").BorderWidth = 2
+            Chart2.Series("Series1").BorderColor = Color.Brown
+            Chart2.Series("Series1").MarkerStyle = DataVisualization.Charting.MarkerStyle.Diamond
+            Chart2.Series("Series1").MarkerColor = Color.Maroon
+            Chart2.ChartAreas(0).AxisY.LabelStyle.Format = "0"
+            Chart2.ChartAreas(0).AxisY2.LabelStyle.Format = "0"
+            Chart2.Series("Series1").MarkerSize = 3
+            Chart2.Series("Series1").BorderWidth = 2
 
-                Chart2.ChartAreas(0).AxisX.LineColor = Color.Black
+            Chart2.ChartAreas(0).AxisX.LineColor = Color.Black
 
-                Chart2.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Gainsboro
-                Chart2.ChartAreas(0).AxisY.LineColor = Color.Black
-                Chart2.ChartAreas(0).AxisY2.LineColor = Color.Black
-                Chart2.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.LightSteelBlue
-                Chart2.ChartAreas(0).AxisY2.MajorGrid.LineColor = Color.LightSteelBlue
+            Chart2.ChartAreas(0).AxisX.MajorGrid.LineColor = Color.Gainsboro
+            Chart2.ChartAreas(0).AxisY.LineColor = Color.Black
+            Chart2.ChartAreas(0).AxisY2.LineColor = Color.Black
+            Chart2.ChartAreas(0).AxisY.MajorGrid.LineColor = Color.LightSteelBlue
+            Chart2.ChartAreas(0).AxisY2.MajorGrid.LineColor = Color.LightSteelBlue
 
-                Chart2.ChartAreas(0).AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart2.ChartAreas(0).AxisY2.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
-                Chart2.AlignDataPointsByAxisLabel()
-                Chart2.DataBind()
-            Loop
+            Chart2.ChartAreas(0).AxisY.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart2.ChartAreas(0).AxisY2.IntervalAutoMode = DataVisualization.Charting.IntervalAutoMode.VariableCount
+            Chart2.AlignDataPointsByAxisLabel()
+            Chart2.DataBind()
+        Catch ex As OleDb.OleDbException
+            MessageBox.Show(ex.Message)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
             myReader.Close()
             thisConnection.Close()
             thisConnection.Dispose()
-        Catch ex As OleDb.OleDbException
-        Catch ex As Exception
         End Try
     End Sub
     
@@ -235,7 +236,9 @@ Public Class DgenScripts
         connection.Close()
         ' Items.Clear reset SelectedIndex to -1, so this selects the first company of the new
         ' sector and redraws for it.
-        Me.Listbox1.SelectedIndex = Me.Listbox1.SelectedIndex + 1
+        If Me.Listbox1.Items.Count > 0 Then
+            Me.Listbox1.SelectedIndex = Me.Listbox1.SelectedIndex + 1
+        End If
         Me.Listbox1.Select()
     End Sub
 
@@ -247,8 +250,8 @@ Public Class DgenScripts
         Chart1.Visible = True
         Dim date1 As Date = New DateTime(DateTimePicker1.Value.Year, DateTimePicker1.Value.Month, DateTimePicker1.Value.Day)
         Dim date2 As Date = New DateTime(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        Dim sqlstring As String = "Select * from dse where code = '" & Listbox1.Text.Replace("'", "''") & "' and dt between #" & date1 & "# and #" & date2 & "# order by dt asc"
-        Dim sql2 As String = "Select * from indexreport where dt between #" & date1 & "# and #" & date2 & "# order by dt asc"
+        Dim sqlstring As String = "Select * from dse where code = '" & Listbox1.Text.Replace("'", "''") & "' and dt between #" & date1.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & date2.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# order by dt asc"
+        Dim sql2 As String = "Select * from indexreport where dt between #" & date1.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & date2.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# order by dt asc"
         FillChartScript(sqlstring)
         FillChartIndex(sql2)
         Form_Resize()
