@@ -60,13 +60,13 @@ Public Class DseGen
 
         Dim cn As OleDbConnection = GetArcdataConnection()
         Dim cm As New OleDbCommand
-        Dim dr2 As OleDbDataReader
+        Dim dr2 As OleDbDataReader = Nothing
         cm.Connection = cn
         cm.CommandText = sqlstring
-        ' The reader is opened before Try, so a connection or query failure reaches the caller
-        ' instead of the empty handlers below.
-        dr2 = cm.ExecuteReader
+        ' A connection failure still reaches the caller. The reader is opened inside Try, so a
+        ' query failure is reported by the handlers below and the connection is still closed.
         Try
+            dr2 = cm.ExecuteReader
 
             Do While dr2.Read()
                 ' The date is shown as, for example, 01-Jun-11.
@@ -86,22 +86,25 @@ Public Class DseGen
                 lvdgen.Items.Add(dlviitem)
             Loop
 
-            dr2.Close()
+        Catch eOleDb As OleDbException
+            MessageBox.Show(eOleDb.Message)
+        Catch et As Exception
+            MessageBox.Show(et.Message)
+        Finally
+            If dr2 IsNot Nothing Then dr2.Close()
             cn.Close()
             cn.Dispose()
-        Catch eOleDb As OleDbException
-        Catch et As Exception
         End Try
     End Sub
 
     Sub FillChart(ByVal sqlstring As String)
         Dim cn As OleDbConnection = GetArcdataConnection()
         Dim cm As New OleDbCommand
-        Dim dr As OleDbDataReader
+        Dim dr As OleDbDataReader = Nothing
         cm.Connection = cn
         cm.CommandText = sqlstring
-        dr = cm.ExecuteReader
         Try
+            dr = cm.ExecuteReader
             ' With no rows in the range, the chart is not rebound and keeps whatever it showed
             ' before.
             If dr.HasRows Then
@@ -141,11 +144,14 @@ Public Class DseGen
                 Chart1.AlignDataPointsByAxisLabel()
                 Chart1.DataBind()
             End If
-            dr.Close()
+        Catch eOleDb As OleDbException
+            MessageBox.Show(eOleDb.Message)
+        Catch et As Exception
+            MessageBox.Show(et.Message)
+        Finally
+            If dr IsNot Nothing Then dr.Close()
             cn.Close()
             cn.Dispose()
-        Catch eOleDb As OleDbException
-        Catch et As Exception
         End Try
     End Sub
     Private Sub FormatList()
