@@ -415,6 +415,8 @@ ErrHandler:
         MyConn.Close()
         Return True
 ErrHandler:
+        MyReader.Close()
+        MyConn.Close()
         Return False
     End Function
 
