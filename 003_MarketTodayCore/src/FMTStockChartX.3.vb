@@ -580,8 +580,8 @@ GetJDateError:
     End Sub
 
     Private Sub btndtsave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btndtsave.Click
-        ' Any failure, including a connection error, is caught and ignored. The user gets no
-        ' message.
+        ' Any failure, including a connection error, is caught and its description is shown to
+        ' the user.
         Try
             Dim PfsCn As OleDbConnection = GetPfsDBConnection()
             ' Only year, month and day are copied, so the stored value is midnight of the picked
@@ -591,8 +591,10 @@ GetJDateError:
             Dim dtsaveCmd As OleDbCommand = New OleDbCommand("Update options set dt= ?", PfsCn)
             dtsaveCmd.Parameters.Add("@dt", OleDbType.Date).Value = dt
             Dim dtsaveReader As OleDbDataReader = dtsaveCmd.ExecuteReader()
+            dtsaveReader.Close()
+            PfsCn.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Error:")
         End Try
     End Sub
 
