@@ -86,10 +86,10 @@ Partial Public Class IndicatorsScan
         OleDBcmd.Parameters.Add("@fdate", OleDbType.Date).Value = fDate
         OleDBcmd.Parameters.Add("@tdate", OleDbType.Date).Value = tDate
 
+        On Error GoTo LoadError
         oleDBdtr = OleDBcmd.ExecuteReader()
 
         'load bar data in array
-        On Error GoTo LoadError
         ' Data always ends with one empty slot, because the array grows after each row is filled.
         ' For 3 rows UBound is 3 and slots 0 to 2 hold bars, so readers stop at UBound(Data) - 1.
         ' With no rows, Data(0) stays empty and no bars are drawn.
@@ -112,6 +112,7 @@ Partial Public Class IndicatorsScan
 
         Return True
 LoadError:
+        oleDBcnn.Close()
         Return False
     End Function
 
@@ -194,7 +195,6 @@ LoadError:
         StockChartX1.IndPropInt("Stochastic Oscillator", 2) = "" & Val(scxp5.Text) & ""
         StockChartX1.IndPropInt("Stochastic Oscillator", 3) = "" & Val(scxp6.Text) & ""
         StockChartX1.IndPropInt("Stochastic Oscillator", 4) = "" & Val(scxp7.Text) & ""
-        StockChartX1.IndPropInt("Stochastic Oscillator", 4) = Height
 
         StockChartX1.SetSeriesUpDownColors("Stochastic Oscillator", crDown, crDown)
 
@@ -292,9 +292,9 @@ ErrHandler:
         OleDBcmd.Parameters.Add("@fdate", OleDbType.Date).Value = fDate
         OleDBcmd.Parameters.Add("@tdate", OleDbType.Date).Value = tDate
 
+        On Error GoTo LoadError
         oleDBdtr = OleDBcmd.ExecuteReader()
 
-        On Error GoTo LoadError
         'prepare array
         ReDim Data(0)
 
@@ -317,6 +317,7 @@ ErrHandler:
 
         Return True
 LoadError:
+        oleDBcnn.Close()
         Return False
     End Function
 
@@ -355,7 +356,7 @@ LoadError:
         StockChartX2.SeriesColor(Symbol & ".volume") = System.Drawing.ColorTranslator.ToOle(System.Drawing.Color.Blue)
         StockChartX2.SeriesWeight(Symbol & ".volume") = 3
 
-        StockChartX2.PanelY1(1) = StockChartX1.Height * 0.8
+        StockChartX2.PanelY1(1) = StockChartX2.Height * 0.8
 
         For lRow = 0 To UBound(Data) - 1
 
@@ -393,7 +394,6 @@ LoadError:
         StockChartX2.IndPropInt("Stochastic Oscillator", 2) = "" & Val(scxp5.Text) & ""
         StockChartX2.IndPropInt("Stochastic Oscillator", 3) = "" & Val(scxp6.Text) & ""
         StockChartX2.IndPropInt("Stochastic Oscillator", 4) = "" & Val(scxp7.Text) & ""
-        StockChartX2.IndPropInt("Stochastic Oscillator", 4) = Height
         StockChartX2.SetSeriesUpDownColors("Stochastic Oscillator", crDown, crDown)
 
         'update chart
@@ -492,11 +492,13 @@ ErrHandler:
         ecmd = New OleDbCommand(sqleod, eodcnn)
 
         success = ecmd.ExecuteNonQuery()
+        eodcnn.Close()
 
-        ' Exceptions from ListBoxoScan are discarded, so a failed scan leaves no message.
+        ' Exceptions from ListBoxoScan are shown to the user in a message.
         Try
             ListBoxoScan()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Market Today")
         End Try
     End Sub
 End Class
