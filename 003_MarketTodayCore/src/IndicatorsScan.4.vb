@@ -197,16 +197,15 @@ Partial Public Class IndicatorsScan
         ' GetEodConnection must hand back an already open connection, since ExecuteReader is
         ' called without Open.
         Dim conn As OleDbConnection = GetEodConnection()
-        Dim Dtr As OleDbDataReader
+        Dim Dtr As OleDbDataReader = Nothing
         Dim olecmd As New OleDbCommand
         olecmd.Connection = conn
         olecmd.CommandText = sqlstring
-        ' ExecuteReader sits outside the Try, so a failing query throws straight to the click
-        ' handler.
-        Dtr = olecmd.ExecuteReader
-        ' Any error while reading rows is caught and dropped. Rows added before it stay in the
-        ' list, and the Close and Dispose calls below are skipped.
+        ' ExecuteReader sits inside the Try, so a failing query is reported like a read error.
+        ' Any error while reading rows is reported in a message. Rows added before it stay in the
+        ' list, and the Finally block closes the reader and connection.
         Try
+            Dtr = olecmd.ExecuteReader
             While (Dtr.Read())
                 Dim newitem As ListViewItem = New ListViewItem(Format(Dtr.Item("code").ToString, ""))
                 newitem.SubItems.Add(Format(Dtr.Item("bseg").ToString, ""))
@@ -251,9 +250,13 @@ Partial Public Class IndicatorsScan
             conn.Close()
             conn.Dispose()
         Catch ex As OleDbException
-
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+        Finally
+            If Dtr IsNot Nothing Then Dtr.Close()
+            conn.Close()
+            conn.Dispose()
         End Try
     End Sub
 
@@ -274,14 +277,14 @@ Partial Public Class IndicatorsScan
         ' GetEodConnection must return an open connection, since ExecuteReader is called without
         ' Open.
         Dim conn As OleDbConnection = GetEodConnection()
-        Dim Dtr As OleDbDataReader
+        Dim Dtr As OleDbDataReader = Nothing
         Dim olecmd As New OleDbCommand
         olecmd.Connection = conn
         olecmd.CommandText = sqlstring
-        ' A failing query throws to the caller here. Read errors inside the Try are dropped,
-        ' keeping the rows added so far.
-        Dtr = olecmd.ExecuteReader
+        ' A failing query or read error inside the Try is reported in a message, keeping the
+        ' rows added so far.
         Try
+            Dtr = olecmd.ExecuteReader
             While (Dtr.Read())
                 Dim newitem As ListViewItem = New ListViewItem(Format(Dtr.Item("code").ToString, ""))
                 newitem.SubItems.Add(Format(Dtr.Item("bseg").ToString, ""))
@@ -304,9 +307,13 @@ Partial Public Class IndicatorsScan
             conn.Close()
             conn.Dispose()
         Catch ex As OleDbException
-
+            MessageBox.Show(ex.Message)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
+        Finally
+            If Dtr IsNot Nothing Then Dtr.Close()
+            conn.Close()
+            conn.Dispose()
         End Try
     End Sub
 
