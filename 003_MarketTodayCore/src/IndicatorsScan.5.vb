@@ -73,9 +73,9 @@ Partial Public Class IndicatorsScan
                 ' Numeric order applies only when both values are numeric, so "9" sorts before
                 ' "10". If only one side is numeric, both fall through to date or text comparison.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    ' Val reads the leading number of the text; IsNumeric has already accepted
-                    ' both strings.
-                    Return Val(string_x).CompareTo(Val(string_y))
+                    ' CDbl reads the whole text, separators and currency signs included; IsNumeric
+                    ' has already accepted both strings.
+                    Return CDbl(string_x).CompareTo(CDbl(string_y))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return Date.Parse(string_x).CompareTo(Date.Parse(string_y))
                 Else
@@ -85,7 +85,7 @@ Partial Public Class IndicatorsScan
             Else
                 ' Descending order swaps the operands rather than negating the result.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_y).CompareTo(Val(string_x))
+                    Return CDbl(string_y).CompareTo(CDbl(string_x))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Return Date.Parse(string_y).CompareTo(Date.Parse(string_x))
                 Else
@@ -132,7 +132,7 @@ Partial Public Class IndicatorsScan
         CmdOleDb.Connection = objConn
         CmdOleDb.CommandText = sqlstring
         ' This runs outside the Try, so a failing query or connection reaches the caller.
-        reader = CmdOleDb.ExecuteReader
+        reader = CmdOleDb.ExecuteReader(System.Data.CommandBehavior.CloseConnection)
 
         Try
             While (reader.Read() = True)
@@ -156,10 +156,10 @@ Partial Public Class IndicatorsScan
                 ' Without this, the row's own style overrides each subitem's colours and the
                 ' highlighting below would not show.
                 lvqr.Items(i).UseItemStyleForSubItems = False
-                ' Q2EPS must hold numeric text for every row. A null q2eps becomes an empty
-                ' string, which CDbl cannot convert; the exception jumps to the Catch and no later
-                ' rows are coloured.
-                If CDbl(lvqr.Items(i).SubItems(3).Text) > 0 Then
+                ' A null q2eps becomes an empty string, which does not parse as a number, so that
+                ' row is left uncoloured.
+                Dim q2 As Double
+                If Double.TryParse(lvqr.Items(i).SubItems(3).Text, q2) AndAlso q2 > 0 Then
                     lvqr.Items(i).SubItems(0).ForeColor = Color.Blue
                     ' Indices 2, 3, 5 and 7 are the single-quarter columns Q1EPS to Q4EPS; the
                     ' cumulative columns 4, 6 and 8 stay uncoloured.
@@ -171,6 +171,8 @@ Partial Public Class IndicatorsScan
             Next
 
         Catch ex
+            MessageBox.Show(ex.Message)
+        Finally
             reader.Close()
         End Try
 
@@ -240,10 +242,10 @@ Partial Public Class IndicatorsScan
         Dim nRows As Integer = cmd.ExecuteNonQuery()
 
         Try
-            ' Any exception from the scan is discarded here.
+            ' Any exception from the scan is reported to the user here.
             ListBoxoScan()
         Catch exc As Exception
-
+            MessageBox.Show(exc.Message)
         End Try
 
     End Sub

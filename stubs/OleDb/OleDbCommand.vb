@@ -47,6 +47,10 @@ Namespace Global.System.Data.OleDb
             Return Run(Function(c) New OleDbDataReader(c.ExecuteReader()))
         End Function
 
+        Public Function ExecuteReader(behavior As CommandBehavior) As OleDbDataReader
+            Return Run(Function(c) New OleDbDataReader(c.ExecuteReader(behavior)))
+        End Function
+
         Public Function ExecuteNonQuery() As Integer
             Return Run(Function(c) c.ExecuteNonQuery())
         End Function
