@@ -71,9 +71,9 @@ Partial Public Class RealTimeScan
 
         dse.Close()
 
-        ' After Clear, SelectedIndex is -1, so this selects the first sector. It needs the sector
-        ' table to return at least one row.
-        ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+        ' After Clear, SelectedIndex is -1, so this selects the first sector, if the sector table
+        ' returned any row.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
         ' These stay hidden while the databases and web pages load, and are shown again once
         ' sizing is done.
         Panel2.Visible = False
@@ -387,6 +387,7 @@ Partial Public Class RealTimeScan
 
 LoadDataError:
 
+        dse.Close()
 
         ' Error
         Return False
