@@ -78,7 +78,6 @@ Partial Public Class RealTimeScan
         StockChartX1.IndPropInt("Stochastic Oscillator", 2) = "" & Val(scxp5.Text) & ""
         StockChartX1.IndPropInt("Stochastic Oscillator", 3) = "" & Val(scxp6.Text) & ""
         StockChartX1.IndPropInt("Stochastic Oscillator", 4) = "" & Val(scxp7.Text) & ""
-        StockChartX1.IndPropInt("Stochastic Oscillator", 4) = CShort(scxpa1)
         StockChartX1.SetSeriesUpDownColors("Stochastic Oscillator", lpanel2, lpanel2)
 
         ipanel2 = StockChartX1.AddChartPanel()
@@ -182,6 +181,8 @@ L0:
 
 ' Reaching this point leaves Data with the rows read so far, including a partly filled last slot.
 L0:
+        oReader.Close()
+        oConnection.Close()
         Return False
     End Function
 
@@ -213,7 +214,7 @@ L0:
         StockChartX2.AddSeries(Symbol & ".volume", SeriesType.stVolumeChart, ipanel2)
         StockChartX2.SeriesColor(Symbol & ".volume") = ColorTranslator.ToOle(Drawing.Color.Blue)
         StockChartX2.SeriesWeight(Symbol & ".volume") = 3
-        StockChartX2.PanelY1(1) = StockChartX1.Height * 0.8
+        StockChartX2.PanelY1(1) = StockChartX2.Height * 0.8
 
         For index = 0 To UBound(Data) - 1
             StockChartX2.AppendValue(Symbol & ".open", Data(index).jDate, Data(index).OpenPrice)
@@ -242,7 +243,6 @@ L0:
         StockChartX2.IndPropInt("Stochastic Oscillator", 2) = "" & Val(scxp5.Text) & ""
         StockChartX2.IndPropInt("Stochastic Oscillator", 3) = "" & Val(scxp6.Text) & ""
         StockChartX2.IndPropInt("Stochastic Oscillator", 4) = "" & Val(scxp7.Text) & ""
-        StockChartX2.IndPropInt("Stochastic Oscillator", 4) = CShort(scxpa1)
         StockChartX2.SetSeriesUpDownColors("Stochastic Oscillator", lpanel2, lpanel2)
 
         currentBar = UBound(Data) / 2 + 1
@@ -367,6 +367,7 @@ L0:
             Catch exp As Exception
 
             End Try
+            EodConnection.Close()
         End If
     End Sub
 
