@@ -70,13 +70,13 @@ Partial Public Class RealTimeScan
 
         Dim sqlconnection As OleDbConnection = GetEodConnection()
 
-        Dim oreader As OleDbDataReader
+        Dim oreader As OleDbDataReader = Nothing
         Dim cmd As New OleDbCommand
         Dim litem As ListViewItem
         cmd.Connection = sqlconnection
         cmd.CommandText = sqlstring
-        oreader = cmd.ExecuteReader
         Try
+            oreader = cmd.ExecuteReader
             Do While oreader.Read
                 litem = New ListViewItem(Format(oreader.Item("code").ToString))
                 litem.SubItems.Add(Format(oreader.Item("bseg").ToString))
@@ -112,12 +112,15 @@ Partial Public Class RealTimeScan
                 lvindscan.Items.Add(litem)
 
             Loop
-            oreader.Close()
-            sqlconnection.Close()
-            sqlconnection.Dispose()
 
         Catch edb As OleDbException
+            MsgBox(edb.Message)
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            If oreader IsNot Nothing Then oreader.Close()
+            sqlconnection.Close()
+            sqlconnection.Dispose()
         End Try
 
     End Sub
@@ -142,13 +145,13 @@ Partial Public Class RealTimeScan
 
         Dim sqlconnection As OleDbConnection = GetEodConnection()
 
-        Dim oreader As OleDbDataReader
+        Dim oreader As OleDbDataReader = Nothing
         Dim cmd As New OleDbCommand
         Dim litem As ListViewItem
         cmd.Connection = sqlconnection
         cmd.CommandText = sqlstring
-        oreader = cmd.ExecuteReader
         Try
+            oreader = cmd.ExecuteReader
             Do While oreader.Read
                 litem = New ListViewItem(Format(oreader.Item("code").ToString))
                 litem.SubItems.Add(Format(oreader.Item("bseg").ToString))
@@ -167,12 +170,15 @@ Partial Public Class RealTimeScan
                 lvindscan.Items.Add(litem)
 
             Loop
-            oreader.Close()
-            sqlconnection.Close()
-            sqlconnection.Dispose()
 
         Catch edb As OleDbException
+            MsgBox(edb.Message)
         Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            If oreader IsNot Nothing Then oreader.Close()
+            sqlconnection.Close()
+            sqlconnection.Dispose()
         End Try
 
     End Sub
@@ -350,8 +356,8 @@ Partial Public Class RealTimeScan
             ' VALUES is positional, so this order must follow the column order of tascan. Each
             ' number is rounded to two places, so -45.678 is stored as -45.68.
             stitle = "INSERT INTO tascan VALUES(?, " & _
-            Format(sma, "0.00") & ", " & Format(rsi, "0.00") & ", " & Format(willr, "0.00") & ", " & Format(cci, "0.00") & ", " & Format(mfi, "0.00") & ", " & Format(vos, "0.00") & ", " & Format(macdar, "0.00") & ", " & Format(macdsignalar, "0.00") & ", " & Format(macdhar, "0.00") & ", " & _
-            Format(macdbr, "0.00") & ", " & Format(macdsignalbr, "0.00") & ", " & Format(macdhbr, "0.00") & ", " & Format(stochadi, "0.00") & ", " & Format(stochadk, "0.00") & ", " & Format(stochseldi, "0.00") & ", " & Format(stochsellk, "0.00") & ")"
+            SqlNum(sma) & ", " & SqlNum(rsi) & ", " & SqlNum(willr) & ", " & SqlNum(cci) & ", " & SqlNum(mfi) & ", " & SqlNum(vos) & ", " & SqlNum(macdar) & ", " & SqlNum(macdsignalar) & ", " & SqlNum(macdhar) & ", " & _
+            SqlNum(macdbr) & ", " & SqlNum(macdsignalbr) & ", " & SqlNum(macdhbr) & ", " & SqlNum(stochadi) & ", " & SqlNum(stochadk) & ", " & SqlNum(stochseldi) & ", " & SqlNum(stochsellk) & ")"
 
             cmd = New OleDbCommand(stitle, sqlconnection)
             ' OLE DB binds parameters by position to "?", so the name "@code" has no effect. Only
@@ -361,10 +367,16 @@ Partial Public Class RealTimeScan
 
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            sqlconnection.Close()
+            sqlconnection.Dispose()
         End Try
 
 
     End Sub
+    Private Function SqlNum(ByVal value As Decimal) As String
+        Return value.ToString("0.00", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
     Private Sub ListBoxoScan()
 
         Timer1.Enabled = True
