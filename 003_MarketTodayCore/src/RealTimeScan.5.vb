@@ -36,6 +36,7 @@ Partial Public Class RealTimeScan
         con.Close()
         Return True
 L0:
+        con.Close()
         Return False
     End Function
     ''' <summary>
@@ -159,8 +160,11 @@ L0:
 
 
                     Catch myerror As OleDbException
+                        MsgBox(myerror.Message, 48, "Market Today 7 Pro")
                     Catch err As Exception
-
+                        MsgBox(err.Message, 48, "Market Today 7 Pro")
+                    Finally
+                        my_conn.Close()
                     End Try
                 End If
 
@@ -319,6 +323,8 @@ L0:
         Catch er As Exception
 
 
+        Finally
+            conn.Close()
         End Try
     End Sub
     Private Sub btnXml_Click_1(sender As System.Object, e As System.EventArgs) Handles btnXml.Click
@@ -481,8 +487,10 @@ L0:
                 lvperatio.Items.Add(item)
             End While
         Catch ex As Exception
-            dr.Close()
+            MsgBox(ex.Message, 48, "Market Today 7 Pro")
             FormatListPE()
+        Finally
+            dr.Close()
             conn.Close()
         End Try
     End Sub
@@ -495,6 +503,7 @@ L0:
         For i As Integer = 0 To lvperatio.Items.Count - 1 ' row
             ' Without this, a ListView ignores the subitem ForeColor values set below.
             lvperatio.Items(i).UseItemStyleForSubItems = False
+            If lvperatio.Items(i).SubItems(3).Text = "" Then Continue For
             If CDbl(lvperatio.Items(i).SubItems(3).Text) > 0 Then '' Positive PE
                 lvperatio.Items(i).SubItems(0).ForeColor = Color.Green
                 lvperatio.Items(i).SubItems(1).ForeColor = Color.Green
