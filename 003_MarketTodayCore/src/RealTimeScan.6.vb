@@ -41,7 +41,7 @@ Partial Public Class RealTimeScan
                 ' Both cells must be numeric to compare by value, so "9" sorts before "10". As
                 ' plain text, "10" would come first.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_x).CompareTo(Val(string_y))
+                    Return CDbl(string_x).CompareTo(CDbl(string_y))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Dim date_x As DateTime = DateTime.Parse(string_x)
                     Dim date_y As DateTime = DateTime.Parse(string_y)
@@ -53,7 +53,7 @@ Partial Public Class RealTimeScan
                 ' Descending order swaps the operands instead of negating the result, so each of
                 ' the three comparison kinds stays symmetric.
                 If IsNumeric(string_x) And IsNumeric(string_y) Then
-                    Return Val(string_y).CompareTo(Val(string_x))
+                    Return CDbl(string_y).CompareTo(CDbl(string_x))
                 ElseIf IsDate(string_x) And IsDate(string_y) Then
                     Dim date_x As DateTime = DateTime.Parse(string_x)
                     Dim date_y As DateTime = DateTime.Parse(string_y)
@@ -87,13 +87,17 @@ Partial Public Class RealTimeScan
         Dim conn4 As OleDbConnection
         conn4 = GetPfsDBConnection()
         Dim cmmd4 As New OleDbCommand("SELECT scripts FROM pfscripts ORDER BY scripts asc", conn4)
-        Dim DBR4 As OleDbDataReader
+        Dim DBR4 As OleDbDataReader = Nothing
 
-        DBR4 = cmmd4.ExecuteReader
-        Do While DBR4.Read
-            iload.Items.Add(DBR4("scripts"))
-        Loop
-        conn4.Close()
+        Try
+            DBR4 = cmmd4.ExecuteReader
+            Do While DBR4.Read
+                iload.Items.Add(DBR4("scripts"))
+            Loop
+        Finally
+            If DBR4 IsNot Nothing Then DBR4.Close()
+            conn4.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -124,12 +128,16 @@ Private Sub rdball_CheckedChanged(ByVal sender As System.Object, ByVal e As Syst
         conn = GetEodConnection()
 
         Dim cmmd As New OleDbCommand("SELECT * FROM Company ORDER BY Cname", conn)
-        Dim DBR As OleDbDataReader
+        Dim DBR As OleDbDataReader = Nothing
 
-        DBR = cmmd.ExecuteReader
-        Do While DBR.Read
-            iload.Items.Add(DBR("cname"))
-        Loop
-        conn.Close()
+        Try
+            DBR = cmmd.ExecuteReader
+            Do While DBR.Read
+                iload.Items.Add(DBR("cname"))
+            Loop
+        Finally
+            If DBR IsNot Nothing Then DBR.Close()
+            conn.Close()
+        End Try
     End Sub
 End Class
