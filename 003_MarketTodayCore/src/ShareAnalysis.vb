@@ -31,6 +31,10 @@ Public Class ShareAnalysis
         Return DBCon
     End Function
 
+    Private Function AccessDate(ByVal d As Date) As String
+        Return d.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     ''' <summary>
     ''' Fills the sector list from eod.mdb, then sets the end date to the latest trading date and
     ''' the start date so the range covers the 20 most recent trading dates.
@@ -99,7 +103,7 @@ Public Class ShareAnalysis
         ' over every code in the range, so svalp is each code's share of the whole market. For
         ' example, 250 of 1000 gives 25. Rows come largest first, and the serial numbers in
         ' ScriptVal turn that order into ranks.
-        sqlstring = "SELECT code, sum(sval) as psval, (SELECT sum(sval) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsval, (psval*100)/dsval as svalp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(sval) desc"
+        sqlstring = "SELECT code, sum(sval) as psval, (SELECT sum(sval) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsval, (psval*100)/dsval as svalp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(sval) desc"
 
         ScriptVal(sqlstring)
 
@@ -112,7 +116,7 @@ Public Class ShareAnalysis
 
         Dim sqlstring As String
 
-        sqlstring = "SELECT code, sum(trd) as ptrd, (SELECT sum(trd) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dtrd, (ptrd*100)/dtrd as trdp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(trd) desc"
+        sqlstring = "SELECT code, sum(trd) as ptrd, (SELECT sum(trd) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dtrd, (ptrd*100)/dtrd as trdp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(trd) desc"
 
         ScriptTrd(sqlstring)
 
@@ -125,7 +129,7 @@ Public Class ShareAnalysis
 
         Dim sqlstring As String
 
-        sqlstring = "SELECT code, sum(vol) as pvol, (SELECT sum(vol) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dvol, (pvol*100)/dvol as volp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(vol) desc"
+        sqlstring = "SELECT code, sum(vol) as pvol, (SELECT sum(vol) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dvol, (pvol*100)/dvol as volp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(vol) desc"
 
         ScriptVol(sqlstring)
 
@@ -140,7 +144,7 @@ Public Class ShareAnalysis
         ' The total comes from dse alone, while each sector sum only counts dse rows whose code
         ' matches a company cname. Codes without a company row add to the denominator but to no
         ' sector, so the sector percentages then add up to less than 100.
-        sqlstring = "SELECT sum(dse.sval) as dval, (SELECT sum(dse.sval) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsval, (dval*100)/dsval as psecval, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.sval) desc"
+        sqlstring = "SELECT sum(dse.sval) as dval, (SELECT sum(dse.sval) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsval, (dval*100)/dsval as psecval, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.sval) desc"
 
         SecVal(sqlstring)
 
@@ -153,7 +157,7 @@ Public Class ShareAnalysis
         dt2 = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
         Dim sqlstring As String
-        sqlstring = "SELECT sum(dse.trd) as dtrd, (SELECT sum(dse.trd) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dstrd, (dtrd*100)/dstrd as psectrd, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.trd) desc"
+        sqlstring = "SELECT sum(dse.trd) as dtrd, (SELECT sum(dse.trd) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dstrd, (dtrd*100)/dstrd as psectrd, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.trd) desc"
 
         SecTrd(sqlstring)
 
@@ -165,7 +169,7 @@ Public Class ShareAnalysis
         dt2 = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
         Dim sqlstring As String
-        sqlstring = "SELECT sum(dse.vol) as dvol, (SELECT sum(dse.vol) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsvol, (dvol*100)/dsvol as psecvol, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.vol) desc"
+        sqlstring = "SELECT sum(dse.vol) as dvol, (SELECT sum(dse.vol) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsvol, (dvol*100)/dsvol as psecvol, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.vol) desc"
 
         SecVol(sqlstring)
 
@@ -181,7 +185,7 @@ Public Class ShareAnalysis
         ' is a share within that sector, not of the market. Dividing sval by 100 inside both sums
         ' gives the Turnover(Crore) figure directly and leaves the percentages unchanged. Single
         ' quotes in the sector name are doubled so the name stays one SQL literal.
-        sqlstring = "SELECT dse.code, sum(dse.sval/100) as psval, (SELECT sum(dse.sval/100) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsval, (psval*100)/dsval as svalp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.sval/100) desc"
+        sqlstring = "SELECT dse.code, sum(dse.sval/100) as psval, (SELECT sum(dse.sval/100) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsval, (psval*100)/dsval as svalp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.sval/100) desc"
 
         SecScriptVal(sqlstring)
 
@@ -222,8 +226,11 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svalp"), "0.00".ToString))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
+            MySQLDataReader.Close()
+            DBCon.Close()
         Catch ex As Exception
             MySQLDataReader.Close()
+            DBCon.Close()
         End Try
 
     End Sub
@@ -237,7 +244,7 @@ Public Class ShareAnalysis
         Dim sqlstring As String
         ' Same sector-limited total as the sector company value report: strdp is each code's share
         ' of the selected sector's trades, not of all trades.
-        sqlstring = "SELECT dse.code, sum(dse.trd) as pstrd, (SELECT sum(dse.trd) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dstrd, (pstrd*100)/dstrd as strdp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.trd) desc"
+        sqlstring = "SELECT dse.code, sum(dse.trd) as pstrd, (SELECT sum(dse.trd) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dstrd, (pstrd*100)/dstrd as strdp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.trd) desc"
 
         SecScriptTrd(sqlstring)
 
@@ -251,7 +258,7 @@ Public Class ShareAnalysis
         Dim sqlstring As String
         ' Same sector-limited total: svolp is each code's share of the selected sector's volume.
         ' The raw volume is scaled to lakh later in SecScriptVol.
-        sqlstring = "SELECT dse.code, sum(dse.vol) as psvol, (SELECT sum(dse.vol) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsvol, (psvol*100)/dsvol as svolp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.vol) desc"
+        sqlstring = "SELECT dse.code, sum(dse.vol) as psvol, (SELECT sum(dse.vol) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsvol, (psvol*100)/dsvol as svolp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.vol) desc"
 
         SecScriptVol(sqlstring)
 
@@ -302,6 +309,9 @@ Public Class ShareAnalysis
             cn.Dispose()
         Catch ex1 As OleDbException
         Catch ex As Exception
+        Finally
+            MySQLDataReader.Close()
+            cn.Close()
         End Try
     End Sub
     Public Sub ScriptTrd(ByVal sqlstring As String)
@@ -535,6 +545,8 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("strdp"), "0.00".ToString))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
+            MySQLDataReader.Close()
+            cn.Close()
         Catch ex As Exception
             MySQLDataReader.Close()
             cn.Close()
@@ -612,7 +624,7 @@ Public Class ShareAnalysis
         ' Lists every code of the selected sector on the end date only (dt2); the start date plays
         ' no part here. This runs on eod.mdb, so it shows eod's dse rows rather than the
         ' arcdata.mdb ones the range reports use.
-        cmd = New OleDbCommand("SELECT DISTINCTROW dse.code, dse.chp, dse.dt, dse.op, dse.hp, dse.cp, dse.sval, dse.trd, dse.lp, dse.vol FROM (Dse INNER JOIN ([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) ON Dse.code = Company.cname) inner join sector on company.secid=sector.secid where sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' and dt=#" & dt2 & "# order by code", cn)
+        cmd = New OleDbCommand("SELECT DISTINCTROW dse.code, dse.chp, dse.dt, dse.op, dse.hp, dse.cp, dse.sval, dse.trd, dse.lp, dse.vol FROM (Dse INNER JOIN ([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) ON Dse.code = Company.cname) inner join sector on company.secid=sector.secid where sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' and dt=#" & AccessDate(dt2) & "# order by code", cn)
         MySQLDataReader = cmd.ExecuteReader()
         Try
             While MySQLDataReader.Read
@@ -660,7 +672,7 @@ Public Class ShareAnalysis
         ' Rows with a zero high or zero low are excluded. That way min(lp) skips zero lows and the
         ' max/min ratio never divides by zero. For example, a high of 120 and a low of 100 give dp
         ' = 1.2. Results are grouped by code over the whole date range and read from arcdata.mdb.
-        cmd = New OleDbCommand("SELECT dse.code, max(dse.hp) as Highest, min(dse.lp) as Lowest, (max(hp)/min(lp)) as dp FROM (Dse INNER JOIN ([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) ON Dse.code = Company.cname) inner join sector on company.secid=sector.secid where sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' and dt between #" & dt2 & "# and #" & dt1 & "# and lp>0 and hp>0 group by dse.code", cn)
+        cmd = New OleDbCommand("SELECT dse.code, max(dse.hp) as Highest, min(dse.lp) as Lowest, (max(hp)/min(lp)) as dp FROM (Dse INNER JOIN ([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) ON Dse.code = Company.cname) inner join sector on company.secid=sector.secid where sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' and dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and lp>0 and hp>0 group by dse.code", cn)
         MySQLDataReader = cmd.ExecuteReader()
         Try
             While MySQLDataReader.Read
@@ -703,55 +715,55 @@ Public Class ShareAnalysis
             End If
 
             If optscriptval.Checked = True Then
-                sqlstring = "SELECT code, sum(sval) as psval, (SELECT sum(sval) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsval, (psval*100)/dsval as svalp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(sval) desc"
+                sqlstring = "SELECT code, sum(sval) as psval, (SELECT sum(sval) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsval, (psval*100)/dsval as svalp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(sval) desc"
 
                 ScriptVal(sqlstring)
             End If
 
             If optscripttrd.Checked = True Then
-                sqlstring = "SELECT code, sum(trd) as ptrd, (SELECT sum(trd) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dtrd, (ptrd*100)/dtrd as trdp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(trd) desc"
+                sqlstring = "SELECT code, sum(trd) as ptrd, (SELECT sum(trd) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dtrd, (ptrd*100)/dtrd as trdp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(trd) desc"
 
                 ScriptTrd(sqlstring)
             End If
 
             If optscriptvol.Checked = True Then
-                sqlstring = "SELECT code, sum(vol) as pvol, (SELECT sum(vol) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dvol, (pvol*100)/dvol as volp from dse where dt between #" & dt2 & "# and #" & dt1 & "# group by code order by sum(vol) desc"
+                sqlstring = "SELECT code, sum(vol) as pvol, (SELECT sum(vol) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dvol, (pvol*100)/dvol as volp from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by code order by sum(vol) desc"
 
                 ScriptVol(sqlstring)
             End If
 
             If optsecval.Checked = True Then
-                sqlstring = "SELECT sum(dse.sval) as dval, (SELECT sum(dse.sval) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsval, (dval*100)/dsval as psecval, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.sval) desc"
+                sqlstring = "SELECT sum(dse.sval) as dval, (SELECT sum(dse.sval) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsval, (dval*100)/dsval as psecval, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.sval) desc"
 
                 SecVal(sqlstring)
             End If
 
             If optsectrd.Checked = True Then
-                sqlstring = "SELECT sum(dse.trd) as dtrd, (SELECT sum(dse.trd) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dstrd, (dtrd*100)/dstrd as psectrd, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.trd) desc"
+                sqlstring = "SELECT sum(dse.trd) as dtrd, (SELECT sum(dse.trd) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dstrd, (dtrd*100)/dstrd as psectrd, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.trd) desc"
 
                 SecTrd(sqlstring)
             End If
 
             If optsecvol.Checked = True Then
-                sqlstring = "SELECT sum(dse.vol) as dvol, (SELECT sum(dse.vol) from dse where dt between #" & dt2 & "# and #" & dt1 & "#) as dsvol, (dvol*100)/dsvol as psecvol, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# group by sector.bseg order by sum(dse.vol) desc"
+                sqlstring = "SELECT sum(dse.vol) as dvol, (SELECT sum(dse.vol) from dse where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "#) as dsvol, (dvol*100)/dsvol as psecvol, sector.bseg FROM (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# group by sector.bseg order by sum(dse.vol) desc"
 
                 SecVol(sqlstring)
             End If
 
             If optsecscriptval.Checked = True Then
-                sqlstring = "SELECT dse.code, sum(dse.sval/100) as psval, (SELECT sum(dse.sval/100) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsval, (psval*100)/dsval as svalp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.sval/100) desc"
+                sqlstring = "SELECT dse.code, sum(dse.sval/100) as psval, (SELECT sum(dse.sval/100) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsval, (psval*100)/dsval as svalp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.sval/100) desc"
 
                 SecScriptVal(sqlstring)
             End If
 
             If optsecscripttrd.Checked = True Then
-                sqlstring = "SELECT dse.code, sum(dse.trd) as pstrd, (SELECT sum(dse.trd) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dstrd, (pstrd*100)/dstrd as strdp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.trd) desc"
+                sqlstring = "SELECT dse.code, sum(dse.trd) as pstrd, (SELECT sum(dse.trd) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dstrd, (pstrd*100)/dstrd as strdp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.trd) desc"
 
                 SecScriptTrd(sqlstring)
             End If
 
             If optsecscriptvol.Checked = True Then
-                sqlstring = "SELECT dse.code, sum(dse.vol) as psvol, (SELECT sum(dse.vol) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsvol, (psvol*100)/dsvol as svolp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & dt2 & "# and #" & dt1 & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.vol) desc"
+                sqlstring = "SELECT dse.code, sum(dse.vol) as psvol, (SELECT sum(dse.vol) from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "') as dsvol, (psvol*100)/dsvol as svolp from (([MS Access;DATABASE=" & Application.StartupPath & "\eod.mdb;PWD=DB_PASSWORD_PLACEHOLDER].[company]) INNER JOIN Dse ON Dse.code = Company.cname) inner join sector on company.secid = sector.secid where dt between #" & AccessDate(dt2) & "# and #" & AccessDate(dt1) & "# and sector.bseg = '" & ListBox1.Text.Replace("'", "''") & "' group by code order by sum(dse.vol) desc"
 
                 SecScriptVol(sqlstring)
             End If
@@ -829,7 +841,7 @@ Public Class ShareAnalysis
         Dim DR As OleDbDataReader
         Dim dts As Date
         dts = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 3 dt from dse where dt < #" & dts & "# group by dt order by dt desc) order by dt asc", DBCon)
+        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 3 dt from dse where dt < #" & AccessDate(dts) & "# group by dt order by dt desc) order by dt asc", DBCon)
         DR = CMD.ExecuteReader()
         Try
             While DR.Read()
@@ -854,7 +866,7 @@ Public Class ShareAnalysis
         Dim DR As OleDbDataReader
         Dim dts As Date
         dts = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 5 dt from dse where dt < #" & dts & "# group by dt order by dt desc) order by dt asc", DBCon)
+        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 5 dt from dse where dt < #" & AccessDate(dts) & "# group by dt order by dt desc) order by dt asc", DBCon)
         DR = CMD.ExecuteReader()
         Try
             While DR.Read()
@@ -878,7 +890,7 @@ Public Class ShareAnalysis
         Dim DR As OleDbDataReader
         Dim dts As Date
         dts = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 10 dt from dse where dt < #" & dts & "# group by dt order by dt desc) order by dt asc", DBCon)
+        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 10 dt from dse where dt < #" & AccessDate(dts) & "# group by dt order by dt desc) order by dt asc", DBCon)
         DR = CMD.ExecuteReader()
         Try
             While DR.Read()
@@ -903,7 +915,7 @@ Public Class ShareAnalysis
         Dim DR As OleDbDataReader
         Dim dts As Date
         dts = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 20 dt from dse where dt < #" & dts & "# group by dt order by dt desc) order by dt asc", DBCon)
+        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 20 dt from dse where dt < #" & AccessDate(dts) & "# group by dt order by dt desc) order by dt asc", DBCon)
         DR = CMD.ExecuteReader()
         Try
             While DR.Read()
@@ -927,7 +939,7 @@ Public Class ShareAnalysis
         Dim DR As OleDbDataReader
         Dim dts As Date
         dts = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
-        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 60 dt from dse where dt < #" & dts & "# group by dt order by dt desc) order by dt asc", DBCon)
+        CMD = New OleDbCommand("SELECT top 1 dt from dse where dt in (select top 60 dt from dse where dt < #" & AccessDate(dts) & "# group by dt order by dt desc) order by dt asc", DBCon)
         DR = CMD.ExecuteReader()
         Try
             While DR.Read()
