@@ -61,31 +61,34 @@ Partial Public Class TradeReview
         Dim rd, rd2, rd3 As OleDb.OleDbDataReader
 
         Dim cn As OleDb.OleDbConnection = GetEodConnection()
-        ' Only companies whose category contains EQ are listed. OLE DB uses % as the wildcard, not
-        ' *.
-        cmd = New OleDb.OleDbCommand("SELECT * FROM Company where category like '%EQ%' ORDER BY Cname", cn)
-        cmd2 = New OleDb.OleDbCommand("SELECT bseg FROM sector group by bseg", cn)
-        rd = cmd.ExecuteReader
-        rd2 = cmd2.ExecuteReader
-        While rd.Read
-            ListBox1.Items.Add(rd("cname"))
-        End While
-        ' SelectedIndex is -1 when nothing is selected, so this selects item 0. That raises
-        ' SelectedIndexChanged, which loads the first company. If no company rows were read, index
-        ' 0 is out of range and an exception is thrown.
-        ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
-        ListBox1.Select()
-        While rd2.Read
-            Listbox2.Items.Add(rd2("bseg"))
-        End While
-        cmd3 = New OleDb.OleDbCommand("SELECT * from dse order by dt asc", cn)
-        rd3 = cmd3.ExecuteReader
-        ' Rows arrive in ascending date order and each one overwrites the picker, so it ends on
-        ' the latest dt. With no rows the picker keeps its value.
-        While rd3.Read
-            DateTimePicker2.Value = rd3("dt")
-        End While
-        cn.Close()
+        Try
+            ' Only companies whose category contains EQ are listed. OLE DB uses % as the wildcard, not
+            ' *.
+            cmd = New OleDb.OleDbCommand("SELECT * FROM Company where category like '%EQ%' ORDER BY Cname", cn)
+            cmd2 = New OleDb.OleDbCommand("SELECT bseg FROM sector group by bseg", cn)
+            rd = cmd.ExecuteReader
+            rd2 = cmd2.ExecuteReader
+            While rd.Read
+                ListBox1.Items.Add(rd("cname"))
+            End While
+            ' SelectedIndex is -1 when nothing is selected, so this selects item 0. That raises
+            ' SelectedIndexChanged, which loads the first company. If no company rows were read,
+            ' nothing is selected.
+            If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+            ListBox1.Select()
+            While rd2.Read
+                Listbox2.Items.Add(rd2("bseg"))
+            End While
+            cmd3 = New OleDb.OleDbCommand("SELECT * from dse order by dt asc", cn)
+            rd3 = cmd3.ExecuteReader
+            ' Rows arrive in ascending date order and each one overwrites the picker, so it ends on
+            ' the latest dt. With no rows the picker keeps its value.
+            While rd3.Read
+                DateTimePicker2.Value = rd3("dt")
+            End While
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
     Private Sub Form_Resize()
@@ -179,12 +182,10 @@ Partial Public Class TradeReview
         cmd5.CommandText = Sqlstring
 
 
-        rd = cmd5.ExecuteReader
-
-
-        ' Only reading is inside Try, so a failing query escapes to the caller. If reading fails
-        ' partway, rows already added stay in the list.
+        ' A failing query or read is reported in a message. If reading fails partway, rows already
+        ' added stay in the list.
         Try
+            rd = cmd5.ExecuteReader
 
             While rd.Read
                 ' i numbers rows from 1 for the Sl column.
@@ -207,8 +208,11 @@ Partial Public Class TradeReview
             cn.Close()
             cn.Dispose()
         Catch ex As System.Data.OleDb.OleDbException
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Market Today")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Market Today")
+        Finally
+            cn.Dispose()
         End Try
     End Sub
 
@@ -220,10 +224,10 @@ Partial Public Class TradeReview
         clearfield()
         Dim squery As String
         ' The time part is dropped, so dt matches only values stored at midnight. The date enters
-        ' the SQL as a #...# literal built from the Date's string form.
+        ' the SQL as a #...# literal in year-month-day form.
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
         ' Access TOP keeps ties at the cut-off, so more than 100 rows can come back.
-        squery = "Select top 100 * from dse where dt = #" & sdate & "# order by sval desc"
+        squery = "Select top 100 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# order by sval desc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -234,7 +238,7 @@ Partial Public Class TradeReview
         Dim squery As String
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
-        squery = "Select top 50 * from dse where dt = #" & sdate & "# order by trd desc"
+        squery = "Select top 50 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# order by trd desc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -245,7 +249,7 @@ Partial Public Class TradeReview
         Dim squery As String
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
-        squery = "Select top 50 * from dse where dt = #" & sdate & "# order by vol desc"
+        squery = "Select top 50 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# order by vol desc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -257,7 +261,7 @@ Partial Public Class TradeReview
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
         ' Sorted by code, so this shows the first 50 codes for the day, not the busiest.
-        squery = "Select top 50 * from dse where dt = #" & sdate & "# order by code asc"
+        squery = "Select top 50 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# order by code asc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -269,7 +273,7 @@ Partial Public Class TradeReview
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
         ' chp>0 leaves out shares that did not change.
-        squery = "Select top 50 * from dse where dt = #" & sdate & "# and chp>0 order by chp desc"
+        squery = "Select top 50 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# and chp>0 order by chp desc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -281,7 +285,7 @@ Partial Public Class TradeReview
         Dim sdate As Date = New Date(DateTimePicker2.Value.Year, DateTimePicker2.Value.Month, DateTimePicker2.Value.Day)
 
         ' Ascending order puts the largest fall first, and chp<0 leaves out unchanged shares.
-        squery = "Select top 50 * from dse where dt = #" & sdate & "# and chp<0 order by chp asc"
+        squery = "Select top 50 * from dse where dt = #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# and chp<0 order by chp asc"
         FillListViewTop(squery)
         FormatListTop()
     End Sub
@@ -329,7 +333,7 @@ Partial Public Class TradeReview
         Dim cn As OleDb.OleDbConnection
 
         cn = GetArcdataConnection()
-        cmd = New OleDb.OleDbCommand("SELECT * FROM dse where code = '" & Replace(symbol, "'", "''") & "' and dt between #" & sdate & "# and #" & edate & "# order by dt asc", cn)
+        cmd = New OleDb.OleDbCommand("SELECT * FROM dse where code = '" & Replace(symbol, "'", "''") & "' and dt between #" & sdate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# and #" & edate.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture) & "# order by dt asc", cn)
         rd = cmd.ExecuteReader
 
         ' Only errors raised while filling Data jump to L0 and give False. Errors opening the
@@ -356,6 +360,7 @@ Partial Public Class TradeReview
         StockChartX1.VolumePostfixLetter = "M"
         Return True
 L0:
+        cn.Close()
         Return False
     End Function
     Private Sub LoadChart(ByRef Symbol As String)
@@ -478,6 +483,7 @@ e_Handler:
         sidebar.StockChartX2.VolumePostfixLetter = "M"
         Return True
 L0:
+        cn.Close()
         Return False
     End Function
 
