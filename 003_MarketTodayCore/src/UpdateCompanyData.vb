@@ -44,8 +44,8 @@ Public Class UpdateCompanyData
         conn.Close()
         ' Items were just cleared, so SelectedIndex is -1 and this selects index 0, the first
         ' company. That raises SelectedIndexChanged, which loads its fields. With no EQ rows the
-        ' list is empty, and setting index 0 raises ArgumentOutOfRangeException.
-        ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+        ' list is empty and nothing is selected.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
         ListBox1.Select()
 
 
@@ -148,13 +148,18 @@ Public Class UpdateCompanyData
 
         Catch ex As Exception
 
+            MsgBox("Error: " + ex.ToString)
+
+        Finally
             dtrd.Close()
-
-
+            conn.Close()
         End Try
 
     End Sub
     Private Sub clearfield()
+        fv.Clear()
+        npat.Clear()
+        listedyr.Clear()
         fname.Clear()
         secid.Clear()
         script.Clear()
@@ -248,6 +253,7 @@ Public Class UpdateCompanyData
         Dim spins1 As String
         Dim spfrgn1 As String
         Dim spdir1 As String
+        Dim conn As OleDbConnection = Nothing
         Try
             'Any text in a textbox is enclosed in single quotes, an empty textbox becomes NULL
             Select Case auc.Text
@@ -528,16 +534,16 @@ Public Class UpdateCompanyData
             End Select
 
             ' The row is found by the name still selected in the list, not by the script box, so
-            ' typing a new code in script renames cname in this statement.
-            Dim conn As OleDbConnection = GetEodConnection()
+            ' typing a new code in script renames cname in the last statement.
+            conn = GetEodConnection()
             'And compile an SQL statement
             Dim data As New OleDbCommand("Update company set fname = " & fname1 _
-                                               & ", cname = " & script1 _
                                                & ", secid = " & secid1 _
                                                & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             ' ExecuteReader runs the UPDATE when it is called, and the reader itself returns no
             ' rows.
             Dim reader As OleDbDataReader = data.ExecuteReader
+            reader.Close()
 
             ' The columns are split over several UPDATE statements on one connection, each keyed
             ' by the same list name.
@@ -550,6 +556,7 @@ Public Class UpdateCompanyData
                                                & ", lstyr = " & listedyr1 _
                                                & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim reader1 As OleDbDataReader = data1.ExecuteReader
+            reader1.Close()
 
             Dim data2 As New OleDbCommand("Update company set aeps = " & aeps1 _
                                                & ", nav = " & nav1 _
@@ -560,6 +567,7 @@ Public Class UpdateCompanyData
                                                & ", mfcp = " & mfcp1 _
                                                & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim reader2 As OleDbDataReader = data2.ExecuteReader
+            reader2.Close()
 
             Dim data3 As New OleDbCommand("Update company set q1eps = " & q1eps1 _
                                                & ", lq1eps = " & lq1eps1 _
@@ -575,6 +583,7 @@ Public Class UpdateCompanyData
                                                & ", yend = " & yend1 _
                                                & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim reader3 As OleDbDataReader = data3.ExecuteReader
+            reader3.Close()
 
             Dim data4 As New OleDbCommand("Update company set fcashdiv = " & cashdiv1 _
                                                & ", stockdiv = " & stockdiv1 _
@@ -583,6 +592,7 @@ Public Class UpdateCompanyData
                                                & ", agm = " & agm1 _
                                                & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim reader4 As OleDbDataReader = data4.ExecuteReader
+            reader4.Close()
 
             ' rightissue takes the value of the right box, the same pairing FillTextBox uses.
             Dim data5 As New OleDbCommand("Update company set idecdt = " & idecdt1 _
@@ -592,17 +602,22 @@ Public Class UpdateCompanyData
                                               & ", rightissue = " & right1 _
                                               & " where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim reader5 As OleDbDataReader = data5.ExecuteReader
+            reader5.Close()
 
             Dim sp As New OleDbCommand("Update company set spdir = " & spdir1 _
                                              & ", spgovt = " & spgovt1 _
                                              & ", spins = " & spins1 _
                                              & ", spfrgn = " & spfrgn1 _
                                              & ", sppub = " & sppub1 _
+                                             & ", cname = " & script1 _
                                              & "  where cname = '" & ListBox1.Text.Replace("'", "''") & "'", conn)
             Dim readersp As OleDbDataReader = sp.ExecuteReader
+            readersp.Close()
 
         Catch ex As Exception
-
+            MsgBox("Error: " + ex.ToString)
+        Finally
+            If conn IsNot Nothing Then conn.Close()
         End Try
     End Sub
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs)
@@ -664,16 +679,20 @@ Public Class UpdateCompanyData
             DateTimePicker1.Text = Format(dsereader.Item("dt"), "dd-MMM-yy".ToString)
 
         Loop
+        dsereader.Close()
         Dim news As New OleDbCommand("SELECT top 1 dt from news order by dt desc", conn)
         Dim newsreader As OleDbDataReader = news.ExecuteReader
         Do While (newsreader.Read)
             DateTimePicker2.Text = Format(newsreader.Item("dt"), "dd-MMM-yy".ToString)
         Loop
+        newsreader.Close()
         Dim index As New OleDbCommand("SELECT top 1 dt from indexreport order by dt desc", conn)
         Dim indexreader As OleDbDataReader = index.ExecuteReader
         Do While (indexreader.Read)
             DateTimePicker3.Text = Format(indexreader.Item("dt"), "dd-MMM-yy".ToString)
         Loop
+        indexreader.Close()
+        conn.Close()
 
 
     End Sub
@@ -690,16 +709,20 @@ Public Class UpdateCompanyData
             DateTimePicker4.Text = Format(dsereader.Item("dt"), "dd-MMM-yy".ToString)
 
         Loop
+        dsereader.Close()
         Dim news As New OleDbCommand("SELECT top 1 dt from news order by dt desc", conn)
         Dim newsreader As OleDbDataReader = news.ExecuteReader
         Do While (newsreader.Read)
             DateTimePicker5.Text = Format(newsreader.Item("dt"), "dd-MMM-yy".ToString)
         Loop
+        newsreader.Close()
         Dim index As New OleDbCommand("SELECT top 1 dt from indexreport order by dt desc", conn)
         Dim indexreader As OleDbDataReader = index.ExecuteReader
         Do While (indexreader.Read)
             DateTimePicker6.Text = Format(indexreader.Item("dt"), "dd-MMM-yy".ToString)
         Loop
+        indexreader.Close()
+        conn.Close()
     End Sub
 
     Private Sub mktscan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mktscan.Click
@@ -773,8 +796,8 @@ Public Class UpdateCompanyData
             Loop
             conn.Close()
             ' As on load, this moves the selection from -1 to the first item and fires the field
-            ' load. An empty list makes index 0 out of range.
-            ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+            ' load. An empty list is left without a selection.
+            If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
             ListBox1.Select()
         Else
 
@@ -787,9 +810,9 @@ Public Class UpdateCompanyData
 
             Loop
             conn.Close()
-            ' Same first-item selection for the MF list, with the same out-of-range case when it
+            ' Same first-item selection for the MF list, skipped when it
             ' is empty.
-            ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+            If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
             ListBox1.Select()
         End If
 
