@@ -73,7 +73,12 @@ Public Class fmtpedia
 
             Loop
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        Finally
             dataread.Close()
+            cn.Close()
+            commandoledb.Dispose()
+            cn.Dispose()
         End Try
     End Sub
 
@@ -117,7 +122,9 @@ Public Class fmtpedia
                 ' of pedia for SELECT * to reach it.
                 Dim buffer() As Byte = CType(dataread(1), Byte())
                 Dim stream As New IO.MemoryStream(buffer)
-                Dim img As New Bitmap(stream)
+                Dim src As New Bitmap(stream)
+                Dim img As New Bitmap(src)
+                src.Dispose()
                 stream.Close()
 
                 Return img
@@ -126,6 +133,11 @@ Public Class fmtpedia
 
                 MessageBox.Show(ex.Message)
                 Return Nothing
+            Finally
+                dataread.Close()
+                cn.Close()
+                command.Dispose()
+                cn.Dispose()
             End Try
 
         Else
