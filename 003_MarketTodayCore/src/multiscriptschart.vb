@@ -252,6 +252,7 @@ Public Class multiscriptschart
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -293,6 +294,7 @@ L0:
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -333,6 +335,7 @@ L0:
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -374,6 +377,7 @@ L0:
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -413,6 +417,7 @@ L0:
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -453,6 +458,7 @@ L0:
 
         Return True
 L0:
+        ARCDATAconn.Close()
         Return False
 
 
@@ -890,6 +896,8 @@ L0:
             Savemultiscriptscmd.Parameters.AddWithValue("@mscript5", Listbox5.Text)
             Savemultiscriptscmd.Parameters.AddWithValue("@mscript6", Listbox6.Text)
             Dim Savemultiscriptsreader As OleDbDataReader = Savemultiscriptscmd.ExecuteReader
+            Savemultiscriptsreader.Close()
+            Savemultiscriptsconn.Close()
 
 
         Catch ex As Exception
