@@ -771,7 +771,7 @@ Public Class pricedata
         If Me.pricedata2009.Checked = True Then
             Dim fdate As New DateTime(Me.DateTimePicker1.Value.Year, Me.DateTimePicker1.Value.Month, Me.DateTimePicker1.Value.Day)
             Dim tdate As New DateTime(Me.DateTimePicker2.Value.Year, Me.DateTimePicker2.Value.Month, Me.DateTimePicker2.Value.Day)
-            sqlfrom = "Select * from dse where code = '" & scriptcode & "' and dt between #" & CStr(fdate) & "# and #" & CStr(tdate) & "# order by dt desc"
+            sqlfrom = "Select * from dse where code = '" & scriptcode & "' and dt between #" & fdate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# and #" & tdate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "# order by dt desc"
         End If
 
         ' All year buttons sit directly on the form, so they form one radio group and at most one
@@ -838,9 +838,9 @@ Public Class pricedata
 
         If Me.pricedata2009.Checked = True Then
             ' The 2009-current button reads the table dse, which has no year suffix.
-            ' FillPriceData2009 opens it in arcdata.mdb rather than strdb.mdb.
-            sqlstring = "Select * from dse where code = '" + scriptcode + "' order by dt desc"
-            Me.FillPriceData2009(sqlstring)
+            ' FillPriceData2009 opens it in arcdata.mdb rather than strdb.mdb, and reads the rows
+            ' between the two dates.
+            Me.FillPriceData2009(sqlfrom)
         End If
 
     End Sub
