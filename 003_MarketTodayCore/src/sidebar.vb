@@ -64,15 +64,17 @@ Public Class sidebar
         lvfp.Visible = False
         Dim conn As OleDbConnection
         conn = GetEodConnection()
-
-        ' Through OLE DB, the LIKE wildcard is %, not *. This keeps only categories that contain
-        ' EQ.
-        Dim sqlstring As New OleDbCommand(("SELECT * FROM Company where category like '%EQ%' order by cname asc"), conn)
-        Dim sdr As OleDbDataReader = sqlstring.ExecuteReader()
-        While sdr.Read()
-            Listbox1.Items.Add(sdr("cname"))
-        End While
-        conn.Close()
+        Try
+            ' Through OLE DB, the LIKE wildcard is %, not *. This keeps only categories that contain
+            ' EQ.
+            Dim sqlstring As New OleDbCommand(("SELECT * FROM Company where category like '%EQ%' order by cname asc"), conn)
+            Dim sdr As OleDbDataReader = sqlstring.ExecuteReader()
+            While sdr.Read()
+                Listbox1.Items.Add(sdr("cname"))
+            End While
+        Finally
+            conn.Close()
+        End Try
     End Sub
 #End Region
 
@@ -111,7 +113,7 @@ Public Class sidebar
     End Sub
 
     ''' <summary>
-    ''' The reader is opened outside the Try block. Errors while reading rows end the fill silently,
+    ''' The reader is opened inside the Try block. Errors while reading rows end the fill with a message,
     ''' which leaves fields cleared or partly filled.
     ''' </summary>
     Public Sub FillTextBox(ByVal Sqlstring As String)
@@ -123,8 +125,8 @@ Public Class sidebar
         Dim filter As New OleDbCommand()
         filter.Connection = con
         filter.CommandText = Sqlstring
-        dr = filter.ExecuteReader()
         Try
+            dr = filter.ExecuteReader()
             'assign value from datareader to text bovx
             While dr.Read
                 If dr("pe") Is DBNull.Value Then
@@ -371,7 +373,11 @@ Public Class sidebar
             'release the resources of the connection
             con.Dispose()
         Catch sqlEx As OleDbException
+            MsgBox("Error: " & sqlEx.ToString)
         Catch generalEx As Exception
+            MsgBox("Error: " & generalEx.ToString)
+        Finally
+            con.Dispose()
         End Try
     End Sub
     Private Sub clearfield()
@@ -446,9 +452,9 @@ Public Class sidebar
         Dim filter As New OleDbCommand()
         filter.Connection = con
         filter.CommandText = sqlstring
-        dr = filter.ExecuteReader()
         Dim objListViewItem As ListViewItem
         Try
+            dr = filter.ExecuteReader()
             While dr.Read
                 objListViewItem = New ListViewItem(dr("yr").ToString)
                 objListViewItem.SubItems.Add(dr("cname").ToString)
@@ -478,9 +484,11 @@ Public Class sidebar
             'release the resources of the connection
             con.Dispose()
         Catch sqlEx As OleDbException
-
+            MsgBox("Error: " & sqlEx.ToString)
         Catch generalEx As Exception
-
+            MsgBox("Error: " & generalEx.ToString)
+        Finally
+            con.Dispose()
         End Try
     End Sub
 #End Region
@@ -517,6 +525,8 @@ Public Class sidebar
         Exit Function
 
 Err:
+        reader.Close()
+        con.Close()
         LoadData = False
         Exit Function
     End Function
