@@ -49,8 +49,8 @@ Public Class ChartwNews
         Loop
 
         ' SelectedIndex is -1 after Clear, so this selects the first company and raises
-        ' SelectedIndexChanged, which loads its chart and news. It needs at least one company row.
-        ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
+        ' SelectedIndexChanged, which loads its chart and news, if there is any company row.
+        If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
 
         c.Close()
 
