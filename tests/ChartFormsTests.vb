@@ -66,6 +66,7 @@ Public Class ChartFormsTests
     Public Sub DgenScriptsChartsTheCloseAndTheIndexOfACompanyAndOfASectorsCompany()
         Companies("ACI", "GP", "BXPHARMA")
         IndexRows()
+        TestDb.Exec("eod", "INSERT INTO sector (secid, bseg) VALUES (3, 'Textile')")
         Using f As New DgenScripts()
             f.Show()
             Assert.Equal("ACI", f.Listbox1.Text)
@@ -74,9 +75,13 @@ Public Class ChartFormsTests
             f.DateTimePicker2.Value = New Date(2026, 3, 4)
             f.DateTimePicker1.Value = New Date(2026, 3, 2)
             Assert.Equal(New Date(2026, 3, 4).ToOADate(), f.Chart2.Series("Series1").Points.Last().XValue)
+            Assert.Equal({102.0, 103, 104}, f.Chart1.Series("Series1").Points.Select(Function(p) p.YValues(0)))
+            Assert.Equal({5002.0, 5003, 5004}, f.Chart2.Series("Series1").Points.Select(Function(p) p.YValues(0)))
             f.Listbox2.Text = "Telecom"
             Assert.Equal({"GP"}, f.Listbox1.Items.Cast(Of String))
             Assert.Equal(204.0, f.Chart1.Series("Series1").Points.Last().YValues(0))
+            f.Listbox2.Text = "Textile"   ' a sector with no company
+            Assert.Equal(0, f.Listbox1.Items.Count)
         End Using
     End Sub
 

@@ -70,6 +70,18 @@ Public Class DataUpdateTests
     End Sub
 
     <Fact>
+    Public Sub UpdateDataCopiesTheLaterDaysWhenTheArchiveEndsOnEodsFirstDay()
+        TestDb.Reset("eod", "arcdata")
+        TestDb.Exec("eod", "INSERT INTO dse (code, dt) VALUES ('AAA', ?), ('AAA', ?)", #3/11/2013#, #3/12/2013#)
+        TestDb.Exec("arcdata", "INSERT INTO dse (code, dt) VALUES ('AAA', ?)", #3/11/2013#)
+        Using f = Shown()
+            Assert.Equal({"Data Updated Successfully"}, Messages(AddressOf f.Button3.PerformClick))
+        End Using
+        Assert.Equal(2L, Count("arcdata", "dse"))
+        Assert.Equal(#3/12/2013#, TestDb.Exec("arcdata", "SELECT max(dt) FROM scandse"))
+    End Sub
+
+    <Fact>
     Public Sub UpdateDataCopiesNothingWhenTheArchiveIsBehindEodOrAlreadyAtItsEnd()
         TestDb.Reset("eod", "arcdata")
         TestDb.Exec("eod", "INSERT INTO dse (code, dt) VALUES ('AAA', ?), ('AAA', ?)", #3/11/2013#, #3/12/2013#)

@@ -123,6 +123,21 @@ Public Class IndicatorsScanTests
     End Sub
 
     <Fact>
+    Public Sub AYearWithNoQ2EpsLeavesTheOtherYearsColoured()
+        Using f = Shown()
+            TestDb.Exec("eod", "INSERT INTO quarterlyreport (yr, cname, q1eps) VALUES ('2025', 'ACI', 1)")
+            TestDb.Exec("eod", "INSERT INTO tascan (code, rsi) VALUES ('ACI', 50)")
+            f.rsi1.Text = "0" : f.rsi2.Text = "100"
+            f.cmdRSI.PerformClick()
+            f.lvindscan.Items(0).Selected = True
+            Raise(f.lvindscan, "OnClick", EventArgs.Empty)
+            Assert.Equal({"", "2.5"}, f.lvqr.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(3).Text))
+            Assert.Equal(Drawing.Color.LawnGreen, f.lvqr.Items(1).SubItems(3).BackColor)
+            Assert.Equal(150, f.StockChartX1.RecordCount)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ColumnClickSortsAndTogglesTheOrder()
         Using f = Shown()
             For k = 0 To 3

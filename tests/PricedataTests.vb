@@ -20,6 +20,10 @@ Public Class PricedataTests
             Assert.Equal({"GP"}, f.ListBox1.Items.Cast(Of String))
             f.ListBox1.SelectedIndex = 0
             Assert.Equal({"05-Mar-24:3.33", "04-Mar-24:-1.5"}, f.lvpricedata.Items.Cast(Of ListViewItem).Select(Function(r) r.Text & ":" & r.SubItems(6).Text))
+            f.DateTimePicker1.Value = #3/5/2024#
+            f.ListBox1.SelectedIndex = -1
+            f.ListBox1.SelectedIndex = 0
+            Assert.Equal({"05-Mar-24"}, f.lvpricedata.Items.Cast(Of ListViewItem).Select(Function(r) r.Text))
         End Using
     End Sub
 End Class

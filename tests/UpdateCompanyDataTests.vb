@@ -46,6 +46,27 @@ Public Class UpdateCompanyDataTests
     End Sub
 
     <Fact>
+    Public Sub SaveDataWithANewScriptCodeRenamesTheCompanyAndKeepsTheOtherEdits()
+        Using f = Shown()
+            f.ListBox1.SelectedIndex = 1
+            f.script.Text = "BBX" : f.nav.Text = "31.5" : f.sppub.Text = "40"
+            f.updbtn1.PerformClick()
+        End Using
+        Assert.Equal({31.5, 40.0}, {TestDb.Exec("eod", "SELECT nav FROM company WHERE cname = 'BBX'"), TestDb.Exec("eod", "SELECT sppub FROM company WHERE cname = 'BBX'")})
+    End Sub
+
+    <Fact>
+    Public Sub OpensOnDatabasesWithNoCompanyAndBothListsStayEmpty()
+        TestDb.Reset("eod", "arcdata")
+        Using f As New UpdateCompanyData()
+            f.Show()
+            f.chkeq.Checked = True
+            f.chkeq.Checked = False
+            Assert.Equal(0, f.ListBox1.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ArcdataAndEodButtonsShowTheLatestDates()
         Using f = Shown()
             For Each db In {"arcdata", "eod"}
