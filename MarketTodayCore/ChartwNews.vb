@@ -167,7 +167,7 @@ Public Class ChartwNews
             While reader.Read
 
                 ' Shows the date as, for example, 05-Mar-13.
-                item = New ListViewItem(Format(reader.Item("dt"), "dd-MMM-yy".ToString))
+                item = New ListViewItem(Format(reader.Item("dt"), "dd-MMM-yy"))
                 item.SubItems.Add(Format(reader.Item("code").ToString, ""))
                 item.SubItems.Add(reader.Item("news").ToString)
 

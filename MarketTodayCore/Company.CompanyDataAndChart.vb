@@ -234,17 +234,17 @@ Partial Public Class Company
                     lvitem.SubItems.Add("")
                 Else
                     ' A value of 3.14159 shows as "3.14".
-                    lvitem.SubItems.Add(Format(oledbread.Item("aeps"), "0.00".ToString))
+                    lvitem.SubItems.Add(Format(oledbread.Item("aeps"), "0.00"))
                 End If
                 If oledbread.Item("ape") Is DBNull.Value Then
                     lvitem.SubItems.Add("")
                 Else
-                    lvitem.SubItems.Add(Format(oledbread.Item("ape"), "0.00".ToString))
+                    lvitem.SubItems.Add(Format(oledbread.Item("ape"), "0.00"))
                 End If
                 If oledbread.Item("pe") Is DBNull.Value Then
                     lvitem.SubItems.Add("")
                 Else
-                    lvitem.SubItems.Add(Format(oledbread.Item("pe"), "0.00".ToString))
+                    lvitem.SubItems.Add(Format(oledbread.Item("pe"), "0.00"))
                 End If
                 If oledbread.Item("nav") Is DBNull.Value Then
                     lvitem.SubItems.Add("")
@@ -260,7 +260,7 @@ Partial Public Class Company
                     lvitem.SubItems.Add("")
                 Else
                     ' The raw amount is divided by 10,000,000, so 250000000 shows as "25.000".
-                    lvitem.SubItems.Add(Format(oledbread.Item("securities") / 10000000, "0.000".ToString))
+                    lvitem.SubItems.Add(Format(oledbread.Item("securities") / 10000000, "0.000"))
                 End If
                 If oledbread.Item("auc") Is DBNull.Value Then
                     lvitem.SubItems.Add("")

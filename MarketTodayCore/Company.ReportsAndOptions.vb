@@ -568,31 +568,31 @@ Partial Class Company
                 Else
                     ' Dates are shown as a two-digit day, an abbreviated month name and a
                     ' two-digit year, separated by hyphens.
-                    fdecdt.Text = Format(drder.Item("fdecdt"), "dd-MMM-yy".ToString)
+                    fdecdt.Text = Format(drder.Item("fdecdt"), "dd-MMM-yy")
                 End If
 
                 If drder.Item("frecdt") Is System.DBNull.Value Then
                     frecdt.Text = String.Empty
                 Else
-                    frecdt.Text = Format(drder.Item("frecdt"), "dd-MMM-yy".ToString)
+                    frecdt.Text = Format(drder.Item("frecdt"), "dd-MMM-yy")
                 End If
 
                 If drder.Item("agm") Is System.DBNull.Value Then
                     agm.Text = String.Empty
                 Else
-                    agm.Text = Format(drder.Item("agm"), "dd-MMM-yy".ToString)
+                    agm.Text = Format(drder.Item("agm"), "dd-MMM-yy")
                 End If
 
                 If drder.Item("idecdt") Is System.DBNull.Value Then
                     idecdt.Text = String.Empty
                 Else
-                    idecdt.Text = Format(drder.Item("idecdt"), "dd-MMM-yy".ToString)
+                    idecdt.Text = Format(drder.Item("idecdt"), "dd-MMM-yy")
                 End If
 
                 If drder.Item("irecdt") Is System.DBNull.Value Then
                     irecdt.Text = String.Empty
                 Else
-                    irecdt.Text = Format(drder.Item("irecdt"), "dd-MMM-yy".ToString)
+                    irecdt.Text = Format(drder.Item("irecdt"), "dd-MMM-yy")
                 End If
             End While
 

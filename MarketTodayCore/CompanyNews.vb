@@ -118,7 +118,7 @@ Public Class CompanyNews
 
                 ' Renders dt as day-month-year, e.g. 5 March 2013 shows as "05-Mar-13". The month
                 ' abbreviation follows the current culture.
-                Dim item As New ListViewItem(Format(r("dt"), "dd-MMM-yy".ToString()))
+                Dim item As New ListViewItem(Format(r("dt"), "dd-MMM-yy"))
 
                 item.SubItems.Add(Format(r("code").ToString(), ""))
                 item.SubItems.Add(r("news").ToString())

@@ -70,7 +70,7 @@ Public Class DseGen
 
             Do While dr2.Read()
                 ' The date is shown as, for example, 01-Jun-11.
-                Dim dlviitem As New ListViewItem(Format(dr2("dt"), "dd-MMM-yy".ToString))
+                Dim dlviitem As New ListViewItem(Format(dr2("dt"), "dd-MMM-yy"))
                 dlviitem.SubItems.Add(dr2("gencindex").ToString)
                 dlviitem.SubItems.Add(dr2("genindexch").ToString)
                 dlviitem.SubItems.Add(dr2("genindexchper").ToString)

@@ -215,7 +215,7 @@ Partial Public Class IndicatorsScan
                 If Dtr.Item("ape") Is DBNull.Value Then
                     newitem.SubItems.Add("")
                 Else
-                    newitem.SubItems.Add(Format(Dtr.Item("ape"), "0.00".ToString))
+                    newitem.SubItems.Add(Format(Dtr.Item("ape"), "0.00"))
                 End If
                 newitem.SubItems.Add(Format(Dtr.Item("sma").ToString, ""))
                 newitem.SubItems.Add(Format(Dtr.Item("rsi").ToString, ""))
@@ -292,7 +292,7 @@ Partial Public Class IndicatorsScan
                 If Dtr.Item("ape") Is DBNull.Value Then
                     newitem.SubItems.Add("")
                 Else
-                    newitem.SubItems.Add(Format(Dtr.Item("ape"), "0.00".ToString))
+                    newitem.SubItems.Add(Format(Dtr.Item("ape"), "0.00"))
                 End If
 
                 newitem.SubItems.Add(Format(Dtr.Item("sma").ToString, ""))

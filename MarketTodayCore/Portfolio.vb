@@ -47,7 +47,7 @@ Public Class Portfolio
 
 
         While dr.Read
-            Dim viw As New ListViewItem(Format(dr("dt"), "dd-MMM-yy".ToString))
+            Dim viw As New ListViewItem(Format(dr("dt"), "dd-MMM-yy"))
             viw.SubItems.Add(dr("script").ToString)
             viw.SubItems.Add(Format(dr("vol").ToString, ""))
             viw.SubItems.Add(dr("rate").ToString)

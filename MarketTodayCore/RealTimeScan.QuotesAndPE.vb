@@ -403,18 +403,18 @@ L0:
             While dr.Read
                 Dim item As New ListViewItem(Format(dr("cname").ToString, ""))
                 item.SubItems.Add(dr("dcp").ToString)
-                item.SubItems.Add(Format((dr("chp")), "0.0".ToString))
+                item.SubItems.Add(Format((dr("chp")), "0.0"))
                 ' Null values are shown as empty cells so every row keeps the same number of
                 ' subitems.
                 If dr("ape") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape"), "0.00"))
                 End If
                 If dr("pe") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("pe"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("pe"), "0.00"))
                 End If
                 item.SubItems.Add(dr("hp").ToString)
                 item.SubItems.Add(dr("lp").ToString)
@@ -424,12 +424,12 @@ L0:
                 If dr("aeps") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("aeps"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("aeps"), "0.00"))
                 End If
                 If dr("eps") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("eps"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("eps"), "0.00"))
                 End If
                 If dr("yend") Is DBNull.Value Then
                     item.SubItems.Add("")
@@ -440,49 +440,49 @@ L0:
                 If dr("mpnav") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("mpnav"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("mpnav"), "0.00"))
                 End If
 
                 ' ape8 through ape40 fill columns 13 to 19 in this order.
                 If dr("ape8") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape8"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape8"), "0.00"))
                 End If
                 If dr("ape10") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape10"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape10"), "0.00"))
                 End If
                 If dr("ape12") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape12"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape12"), "0.00"))
                 End If
                 If dr("ape15") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape15"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape15"), "0.00"))
                 End If
                 If dr("ape20") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape20"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape20"), "0.00"))
                 End If
                 If dr("ape25") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape25"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape25"), "0.00"))
                 End If
                 If dr("ape40") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("ape40"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("ape40"), "0.00"))
                 End If
                 If dr("mktcap") Is DBNull.Value Then
                     item.SubItems.Add("")
                 Else
-                    item.SubItems.Add(Format(dr("mktcap"), "0.00".ToString))
+                    item.SubItems.Add(Format(dr("mktcap"), "0.00"))
                 End If
                 lvperatio.Items.Add(item)
             End While

@@ -85,7 +85,7 @@ Partial Public Class RealTimeScan
                 If oreader.Item("ape") Is DBNull.Value Then
                     litem.SubItems.Add("")
                 Else
-                    litem.SubItems.Add(Format(oreader.Item("ape"), "0.00".ToString))
+                    litem.SubItems.Add(Format(oreader.Item("ape"), "0.00"))
 
                 End If
                 litem.SubItems.Add(Format(oreader.Item("sma").ToString))
@@ -159,7 +159,7 @@ Partial Public Class RealTimeScan
                 If oreader.Item("ape") Is DBNull.Value Then
                     litem.SubItems.Add("")
                 Else
-                    litem.SubItems.Add(Format(oreader.Item("ape"), "0.00".ToString))
+                    litem.SubItems.Add(Format(oreader.Item("ape"), "0.00"))
                 End If
                 litem.SubItems.Add(Format(oreader.Item("sma").ToString))
                 litem.SubItems.Add(Format(oreader.Item("rsi").ToString))

@@ -222,8 +222,8 @@ Public Class ShareAnalysis
                 serial = i
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader.Item("code").ToString, ""))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psval"), "0.00".ToString))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svalp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psval"), "0.00"))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svalp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -300,8 +300,8 @@ Public Class ShareAnalysis
                 ' psval is the raw sum of sval; dividing by 100 fills the Turnover(Crore) column.
                 ' For example, 12345 shows as 123.45. The percentage was already computed in SQL
                 ' and is shown unscaled.
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psval") / 100, "0.00".ToString))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svalp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psval") / 100, "0.00"))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svalp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -343,7 +343,7 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("code").ToString, ""))
                 ' Trade counts are shown as the query returns them, with no scaling.
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("ptrd").ToString, ""))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("trdp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("trdp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -383,7 +383,7 @@ Public Class ShareAnalysis
                 ' Volume is divided by 100000 for the Volume(Lakh) column, so 2,500,000 shows as
                 ' 25.
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("pvol") / 100000.ToString, ""))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("volp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("volp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -422,8 +422,8 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("bseg").ToString, ""))
                 ' Same scaling by 100 as ScriptVal: a sector sum of 50000 shows as 500.00.
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("dval") / 100, "0.00".ToString))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psecval"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("dval") / 100, "0.00"))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psecval"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -462,7 +462,7 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("bseg").ToString, ""))
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("dtrd").ToString, ""))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psectrd"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psectrd"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -498,8 +498,8 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("bseg").ToString, ""))
                 ' Scaled by 100000 for the Volume(Lakh) column, so 12,000,000 shows as 120.00.
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("dvol") / 100000, "0.00".ToString))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psecvol"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("dvol") / 100000, "0.00"))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psecvol"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -542,7 +542,7 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("code").ToString, ""))
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("pstrd").ToString, ""))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("strdp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("strdp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -579,8 +579,8 @@ Public Class ShareAnalysis
                 MySQLDataReaderListViewItem = New ListViewItem(serial)
                 MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("code").ToString, ""))
                 ' Scaled by 100000 as in SecVol, so 3,000,000 shows as 30.00.
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psvol") / 100000, "0.00".ToString))
-                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svolp"), "0.00".ToString))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("psvol") / 100000, "0.00"))
+                MySQLDataReaderListViewItem.SubItems.Add(Format(MySQLDataReader("svolp"), "0.00"))
                 lvtrd.Items.Add(MySQLDataReaderListViewItem)
             End While
             MySQLDataReader.Close()
@@ -630,7 +630,7 @@ Public Class ShareAnalysis
             While MySQLDataReader.Read
                 ' The item text is the date, so Ch% lands at SubItems(6), the index FormatList
                 ' reads.
-                MySQLDataReaderListViewItem = New ListViewItem(Format(MySQLDataReader("dt"), "dd-MMM-yy".ToString))
+                MySQLDataReaderListViewItem = New ListViewItem(Format(MySQLDataReader("dt"), "dd-MMM-yy"))
                 MySQLDataReaderListViewItem.SubItems.Add(MySQLDataReader("code").ToString)
                 MySQLDataReaderListViewItem.SubItems.Add(MySQLDataReader("op").ToString)
                 MySQLDataReaderListViewItem.SubItems.Add(MySQLDataReader("hp").ToString)

@@ -192,7 +192,7 @@ Partial Public Class TradeReview
                 i = i + 1
                 Dim lvw As New ListViewItem(CStr(i))
                 lvw.SubItems.Add(rd("code").ToString)
-                lvw.SubItems.Add(Format(rd("dt"), "dd-MMM-yy".ToString))
+                lvw.SubItems.Add(Format(rd("dt"), "dd-MMM-yy"))
                 lvw.SubItems.Add(rd("op").ToString)
                 lvw.SubItems.Add(rd("hp").ToString)
                 lvw.SubItems.Add(rd("lp").ToString)

@@ -135,13 +135,13 @@ Public Class UpdateCompanyData
                 If dtrd.Item("aeps") Is DBNull.Value Then aeps.Text = String.Empty Else aeps.Text = dtrd.Item("aeps")
                 ' Dates are shown as day, abbreviated month and two-digit year, and this same text
                 ' is what a save writes back to the column.
-                If dtrd.Item("fdecdt") Is DBNull.Value Then fdecdt.Text = String.Empty Else fdecdt.Text = Format(dtrd.Item("fdecdt"), "dd-MMM-yy".ToString)
-                If dtrd.Item("frecdt") Is DBNull.Value Then frecdt.Text = String.Empty Else frecdt.Text = Format(dtrd.Item("frecdt"), "dd-MMM-yy".ToString)
-                If dtrd.Item("agm") Is DBNull.Value Then agm.Text = String.Empty Else agm.Text = Format(dtrd.Item("agm"), "dd-MMM-yy".ToString)
-                If dtrd.Item("idecdt") Is DBNull.Value Then idecdt.Text = String.Empty Else idecdt.Text = Format(dtrd.Item("idecdt"), "dd-MMM-yy".ToString)
-                If dtrd.Item("irecdt") Is DBNull.Value Then irecdt.Text = String.Empty Else irecdt.Text = Format(dtrd.Item("irecdt"), "dd-MMM-yy".ToString)
+                If dtrd.Item("fdecdt") Is DBNull.Value Then fdecdt.Text = String.Empty Else fdecdt.Text = Format(dtrd.Item("fdecdt"), "dd-MMM-yy")
+                If dtrd.Item("frecdt") Is DBNull.Value Then frecdt.Text = String.Empty Else frecdt.Text = Format(dtrd.Item("frecdt"), "dd-MMM-yy")
+                If dtrd.Item("agm") Is DBNull.Value Then agm.Text = String.Empty Else agm.Text = Format(dtrd.Item("agm"), "dd-MMM-yy")
+                If dtrd.Item("idecdt") Is DBNull.Value Then idecdt.Text = String.Empty Else idecdt.Text = Format(dtrd.Item("idecdt"), "dd-MMM-yy")
+                If dtrd.Item("irecdt") Is DBNull.Value Then irecdt.Text = String.Empty Else irecdt.Text = Format(dtrd.Item("irecdt"), "dd-MMM-yy")
                 If dtrd.Item("rightissue") Is DBNull.Value Then right.Text = String.Empty Else right.Text = Format(dtrd.Item("rightissue").ToString(), "")
-                If dtrd.Item("rightrecdt") Is DBNull.Value Then rightrecdt.Text = String.Empty Else rightrecdt.Text = Format(dtrd.Item("rightrecdt"), "dd-MMM-yy".ToString)
+                If dtrd.Item("rightrecdt") Is DBNull.Value Then rightrecdt.Text = String.Empty Else rightrecdt.Text = Format(dtrd.Item("rightrecdt"), "dd-MMM-yy")
 
             End While
 
@@ -676,20 +676,20 @@ Public Class UpdateCompanyData
         Dim dsereader As OleDbDataReader = dse.ExecuteReader
         Do While (dsereader.Read)
 
-            DateTimePicker1.Text = Format(dsereader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker1.Text = Format(dsereader.Item("dt"), "dd-MMM-yy")
 
         Loop
         dsereader.Close()
         Dim news As New OleDbCommand("SELECT top 1 dt from news order by dt desc", conn)
         Dim newsreader As OleDbDataReader = news.ExecuteReader
         Do While (newsreader.Read)
-            DateTimePicker2.Text = Format(newsreader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker2.Text = Format(newsreader.Item("dt"), "dd-MMM-yy")
         Loop
         newsreader.Close()
         Dim index As New OleDbCommand("SELECT top 1 dt from indexreport order by dt desc", conn)
         Dim indexreader As OleDbDataReader = index.ExecuteReader
         Do While (indexreader.Read)
-            DateTimePicker3.Text = Format(indexreader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker3.Text = Format(indexreader.Item("dt"), "dd-MMM-yy")
         Loop
         indexreader.Close()
         conn.Close()
@@ -706,20 +706,20 @@ Public Class UpdateCompanyData
         Dim dsereader As OleDbDataReader = dse.ExecuteReader
         Do While (dsereader.Read)
 
-            DateTimePicker4.Text = Format(dsereader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker4.Text = Format(dsereader.Item("dt"), "dd-MMM-yy")
 
         Loop
         dsereader.Close()
         Dim news As New OleDbCommand("SELECT top 1 dt from news order by dt desc", conn)
         Dim newsreader As OleDbDataReader = news.ExecuteReader
         Do While (newsreader.Read)
-            DateTimePicker5.Text = Format(newsreader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker5.Text = Format(newsreader.Item("dt"), "dd-MMM-yy")
         Loop
         newsreader.Close()
         Dim index As New OleDbCommand("SELECT top 1 dt from indexreport order by dt desc", conn)
         Dim indexreader As OleDbDataReader = index.ExecuteReader
         Do While (indexreader.Read)
-            DateTimePicker6.Text = Format(indexreader.Item("dt"), "dd-MMM-yy".ToString)
+            DateTimePicker6.Text = Format(indexreader.Item("dt"), "dd-MMM-yy")
         Loop
         indexreader.Close()
         conn.Close()

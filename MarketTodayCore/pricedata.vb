@@ -133,7 +133,7 @@ Public Class pricedata
             While dr.Read = True
                 ' Format on a date value gives text like 05-Mar-99, and the month abbreviation
                 ' follows the current culture.
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 ' Each field name must exist in the result set. A missing name throws inside the
                 ' loop, the Catch below ends the loop without a message, and rows already added
@@ -190,7 +190,7 @@ Public Class pricedata
         Try
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -244,7 +244,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -297,7 +297,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -350,7 +350,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
                 lvitem.SubItems.Add(dr.Item("lp").ToString)
@@ -403,7 +403,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -455,7 +455,7 @@ Public Class pricedata
         Try
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -507,7 +507,7 @@ Public Class pricedata
         Try
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -562,7 +562,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -616,7 +616,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -671,7 +671,7 @@ Public Class pricedata
 
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)
@@ -728,7 +728,7 @@ Public Class pricedata
         Try
 
             While dr.Read = True
-                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy".ToString))
+                Dim lvitem As New ListViewItem(Format(dr.Item("dt"), "dd-MMM-yy"))
                 lvitem.SubItems.Add(Format(dr.Item("code").ToString, ""))
                 lvitem.SubItems.Add(dr.Item("op").ToString)
                 lvitem.SubItems.Add(dr.Item("hp").ToString)

@@ -330,29 +330,29 @@ Public Class sidebar
                 If dr("fdecdt") Is DBNull.Value Then
                     fdecdt.Text = String.Empty
                 Else
-                    fdecdt.Text = Format(dr("fdecdt"), "dd-MMM-yy".ToString)
+                    fdecdt.Text = Format(dr("fdecdt"), "dd-MMM-yy")
                 End If
                 If dr("frecdt") Is DBNull.Value Then
                     frecdt.Text = String.Empty
                 Else
-                    frecdt.Text = Format(dr("frecdt"), "dd-MMM-yy".ToString)
+                    frecdt.Text = Format(dr("frecdt"), "dd-MMM-yy")
                 End If
 
                 If dr("agm") Is DBNull.Value Then
                     agm.Text = String.Empty
                 Else
-                    agm.Text = Format(dr("agm"), "dd-MMM-yy".ToString)
+                    agm.Text = Format(dr("agm"), "dd-MMM-yy")
                 End If
                 If dr("idecdt") Is DBNull.Value Then
                     idecdt.Text = String.Empty
                 Else
-                    idecdt.Text = Format(dr("idecdt"), "dd-MMM-yy".ToString)
+                    idecdt.Text = Format(dr("idecdt"), "dd-MMM-yy")
                 End If
 
                 If dr("irecdt") Is DBNull.Value Then
                     irecdt.Text = String.Empty
                 Else
-                    irecdt.Text = Format(dr("irecdt"), "dd-MMM-yy".ToString)
+                    irecdt.Text = Format(dr("irecdt"), "dd-MMM-yy")
                 End If
 
                 If dr("rightissue") Is DBNull.Value Then
@@ -364,7 +364,7 @@ Public Class sidebar
                 If dr("rightrecdt") Is DBNull.Value Then
                     rightrecdt.Text = String.Empty
                 Else
-                    rightrecdt.Text = Format(dr("rightrecdt"), "dd-MMM-yy".ToString)
+                    rightrecdt.Text = Format(dr("rightrecdt"), "dd-MMM-yy")
                 End If
             End While
             'close the datareader
