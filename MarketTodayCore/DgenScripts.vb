@@ -79,8 +79,6 @@ Public Class DgenScripts
     ''' of Chart1.
     ''' </summary>
     Public Sub FillChartScript(ByVal sqlstring As String)
-        Dim companyname As New String(CType("", Char()))
-        companyname = CStr(DateTime.Now.Date)
         Dim thisConnection As OleDb.OleDbConnection = GetArcdataConnection()
         Dim command1 As New OleDb.OleDbCommand()
         Dim myReader As OleDb.OleDbDataReader
@@ -140,8 +138,6 @@ Public Class DgenScripts
     ''' as the share chart.
     ''' </summary>
     Public Sub FillChartIndex(ByVal sqlstring As String)
-        Dim companyname As New String(CType("", Char()))
-        companyname = CStr(DateTime.Now.Date)
         Dim thisConnection As OleDb.OleDbConnection = GetArcdataConnection()
         Dim command1 As New OleDb.OleDbCommand()
         Dim myReader As OleDb.OleDbDataReader
