@@ -361,11 +361,11 @@ L0:
 
             Try
                 ProgressBar1.Value = 0
-                ' Any exception from ListBoxoScan is caught here and produces no message.
+                ' Any exception from ListBoxoScan is caught here and shown in a message.
                 ListBoxoScan()
 
             Catch exp As Exception
-
+                MsgBox(exp.Message, MsgBoxStyle.Exclamation, "Market Today")
             End Try
             EodConnection.Close()
         End If

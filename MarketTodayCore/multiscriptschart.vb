@@ -878,7 +878,7 @@ L0:
     ''' </summary>
     Private Sub btUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btUpdate.Click
 
-        ' Errors are caught and dropped, so a failed save shows no message.
+        ' Any failure is caught and its description is shown to the user.
         Try
             Dim Savemultiscriptsconn As OleDbConnection
             Savemultiscriptsconn = GetPfsDBConnection()
@@ -901,7 +901,7 @@ L0:
 
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Error:")
         End Try
 
     End Sub
