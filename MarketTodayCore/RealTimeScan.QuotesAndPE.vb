@@ -106,10 +106,10 @@ L0:
             ' The scan is refused when the last scan date is older than the EOD date, or when the
             ' equity date equals it.
             If ScanDseDt.Value < iEodDt.Value Then
-                MsgBox("Please make sure that you have updated EOD Data before attempting to realtime Scan", 48, "Market Today 7 Pro")
+                MsgBox("Please make sure that you have updated EOD Data before attempting to realtime Scan", MsgBoxStyle.Exclamation, "Market Today 7 Pro")
                 Exit Sub
             ElseIf EqDt.Value = iEodDt.Value Then
-                MsgBox("Please try after sometimes", 48, "Market Today 7 Pro")
+                MsgBox("Please try after sometimes", MsgBoxStyle.Exclamation, "Market Today 7 Pro")
                 Exit Sub
 
             Else
@@ -160,9 +160,9 @@ L0:
 
 
                     Catch myerror As OleDbException
-                        MsgBox(myerror.Message, 48, "Market Today 7 Pro")
+                        MsgBox(myerror.Message, MsgBoxStyle.Exclamation, "Market Today 7 Pro")
                     Catch err As Exception
-                        MsgBox(err.Message, 48, "Market Today 7 Pro")
+                        MsgBox(err.Message, MsgBoxStyle.Exclamation, "Market Today 7 Pro")
                     Finally
                         my_conn.Close()
                     End Try
@@ -487,7 +487,7 @@ L0:
                 lvperatio.Items.Add(item)
             End While
         Catch ex As Exception
-            MsgBox(ex.Message, 48, "Market Today 7 Pro")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Market Today 7 Pro")
             FormatListPE()
         Finally
             dr.Close()
