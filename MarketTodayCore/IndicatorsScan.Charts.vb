@@ -329,7 +329,6 @@ LoadError:
     Private Sub LoadChart2(ByRef Symbol As String)
         On Error GoTo ErrHandler
         Dim lRow As Long, i_GraphPanel As Long
-        Dim Height As Double = 1.9
         Dim crUp As UInteger
         Dim crDown As UInteger
         Dim crBgnd As UInteger

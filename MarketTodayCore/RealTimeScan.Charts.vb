@@ -194,10 +194,8 @@ L0:
         On Error GoTo L0
         Dim lpanel2 As UInteger
         Dim ipanel2 As Long
-        Dim scxpa1 As Double
         Dim bullColor, bearColor As UInteger
         Dim index As Long
-        scxpa1 = 1.9
         bearColor = Convert.ToUInt32(ColorTranslator.ToOle(Drawing.Color.Red))
         bullColor = Convert.ToUInt32(ColorTranslator.ToOle(Drawing.Color.White))
         lpanel2 = Convert.ToUInt32(ColorTranslator.ToOle(Drawing.Color.Green))
