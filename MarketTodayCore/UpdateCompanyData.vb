@@ -810,8 +810,7 @@ Public Class UpdateCompanyData
 
             Loop
             conn.Close()
-            ' Same first-item selection for the MF list, skipped when it
-            ' is empty.
+            ' Same first-item selection for the MF list, skipped when it is empty.
             If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = ListBox1.SelectedIndex + 1
             ListBox1.Select()
         End If
