@@ -199,7 +199,9 @@ Partial Public Class Company
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
         TabControl1.SelectedIndex = 0
-        ' The Annual Report picture is the company picked before the list is cleared for the sector.
+        ' The Annual Report picture and the chart are of the company picked before the list is
+        ' cleared for the sector.
+        Dim cname As String = ListBox1.Text
         Me.DBPix1.Image = GetImageFromDB(ListBox1.Text)
         ListBox1.Items.Clear()
         Dim cn As OleDb.OleDbConnection = GetEodConnection()
@@ -230,10 +232,10 @@ Partial Public Class Company
 
         ' When loading fails, the user is warned and the chart is left empty rather than drawn
         ' from partial data.
-        If LoadData3("" & ListBox2.Text() & "") = False Then
-            MsgBox("Couldn't load " & ListBox2.Text() & "", MsgBoxStyle.Exclamation, "Market Today")
+        If LoadData3("" & cname & "") = False Then
+            MsgBox("Couldn't load " & cname & "", MsgBoxStyle.Exclamation, "Market Today")
         Else
-            Call LoadChart("" & ListBox2.Text() & "")
+            Call LoadChart("" & cname & "")
         End If
 
     End Sub

@@ -75,7 +75,7 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
-    Public Sub AnnualReportShowsThePictureOfTheCompanyPickedBeforeTheSector()
+    Public Sub AnnualReportAndChartShowTheCompanyPickedBeforeTheSector()
         Using f = Shown()
             Using bmp As New Drawing.Bitmap(2, 2), ms As New IO.MemoryStream()
                 bmp.SetPixel(0, 0, Drawing.Color.Red)
@@ -87,6 +87,7 @@ Public Class CompanyTests
             f.ListBox2.SelectedIndex = 1
             f.TabControl1.SelectedIndex = 3   ' Annual Report
             Assert.Equal(Drawing.Color.Red.ToArgb(), CType(f.DBPix1.Image, Drawing.Bitmap).GetPixel(0, 0).ToArgb())
+            Assert.Equal({"ABBANK", "5", "43"}, {f.StockChartX1.Symbol, f.StockChartX1.RecordCount.ToString, f.StockChartX1.GetValue("ABBANK.close", 5).ToString})
             f.ListBox2.SelectedIndex = 0
             f.ListBox1.SelectedIndex = 1   ' CITYBANK has none
             f.ListBox2.SelectedIndex = 1
